@@ -1,0 +1,16 @@
+namespace Chupdater.My
+{
+using Microsoft.VisualBasic.Devices;
+using System.CodeDom.Compiler;
+using System.ComponentModel;
+using System.Diagnostics;
+
+    [GeneratedCode("MyTemplate", "8.0.0.0"), EditorBrowsable(EditorBrowsableState.Never)]
+    internal class MyComputer : Computer
+    {
+        [EditorBrowsable(EditorBrowsableState.Never), DebuggerHidden]
+        public MyComputer()
+        {
+        }
+    }
+}

@@ -1,0 +1,316 @@
+namespace Chupdater
+{
+using Chupdater.My;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using System;
+using System.ComponentModel;
+using System.Diagnostics;
+using System.Drawing;
+using System.IO;
+using System.Net;
+using System.Runtime.CompilerServices;
+using System.Windows.Forms;
+
+    [DesignerGenerated]
+    public class frmMain : Form, IMessageFilter
+    {
+        private string LatestVersionURL;
+        private string InfoURL;
+        private string DownloadURL;
+        private string DownloadedPath;
+        private string AppName;
+        private bool BackCancel;
+        [AccessedThroughProperty("Client")]
+        private WebClient _Client;
+        private IContainer components;
+        [AccessedThroughProperty("Web")]
+        private WebBrowser _Web;
+
+        [DebuggerNonUserCode]
+        public frmMain()
+        {
+            EventHandler handler = new EventHandler(frmMain_Load);
+            base.Load += handler;
+            this.InitializeComponent();
+        }
+
+        [DebuggerStepThrough]
+        private void InitializeComponent()
+        {
+            ComponentResourceManager resources = new ComponentResourceManager(typeof(frmMain));
+            Web = new WebBrowser();
+            this.SuspendLayout();
+            Web.Dock = DockStyle.Fill;
+            Web.IsWebBrowserContextMenuEnabled = false;
+            Web.Location = new Point(0, 0);
+            Web.MinimumSize = new Size(20, 20);
+            Web.Name = "Web";
+            Web.ScriptErrorsSuppressed = true;
+            Web.Size = new Size(714, 515);
+            Web.TabIndex = 0;
+            this.AutoScaleDimensions = new SizeF(6f, 13f);
+            this.AutoScaleMode = AutoScaleMode.Font;
+            this.ClientSize = new Size(714, 515);
+            this.Controls.Add(Web);
+            this.FormBorderStyle = FormBorderStyle.FixedSingle;
+            this.Icon = (Icon)resources.GetObject("$this.Icon");
+            this.MaximizeBox = false;
+            this.MinimizeBox = false;
+            this.Name = "frmMain";
+            this.StartPosition = FormStartPosition.CenterScreen;
+            this.Text = "Actualización de software";
+            this.ResumeLayout(false);
+        }
+
+        [DebuggerNonUserCode]
+        protected override void Dispose(bool disposing)
+        {
+            try
+            {
+                if (disposing && (this.components != null))
+                {
+                    this.components.Dispose();
+                }
+            }
+            finally
+            {
+                base.Dispose(disposing);
+            }
+        }
+
+        internal virtual WebBrowser Web
+        {
+            [DebuggerNonUserCode]
+            get
+            {
+                return this._Web;
+            }
+            [MethodImpl(MethodImplOptions.Synchronized), DebuggerNonUserCode]
+            set
+            {
+                WebBrowserNavigatingEventHandler handler = new WebBrowserNavigatingEventHandler(this.Web_Navigating);
+                WebBrowserNavigatedEventHandler handler2 = new WebBrowserNavigatedEventHandler(this.Web_Navigated);
+                WebBrowserDocumentCompletedEventHandler handler3 = new WebBrowserDocumentCompletedEventHandler(this.Web_DocumentCompleted);
+                if (this._Web != null)
+                {
+                    this._Web.Navigating -= handler;
+                    this._Web.Navigated -= handler2;
+                    this._Web.DocumentCompleted -= handler3;
+                }
+                this._Web = value;
+                if (this._Web != null)
+                {
+                    this._Web.Navigating += handler;
+                    this._Web.Navigated += handler2;
+                    this._Web.DocumentCompleted += handler3;
+                }
+            }
+        }
+
+        private WebClient Client
+        {
+            [DebuggerNonUserCode]
+            get
+            {
+                return this._Client;
+            }
+            [MethodImpl(MethodImplOptions.Synchronized), DebuggerNonUserCode]
+            set
+            {
+                DownloadProgressChangedEventHandler handler = new DownloadProgressChangedEventHandler(this.Client_DownloadProgressChanged);
+                AsyncCompletedEventHandler handler2 = new AsyncCompletedEventHandler(this.Client_DownloadFileCompleted);
+                if (this._Client != null)
+                {
+                    this._Client.DownloadProgressChanged -= handler;
+                    this._Client.DownloadFileCompleted -= handler2;
+                }
+                this._Client = value;
+                if (this._Client != null)
+                {
+                    this._Client.DownloadProgressChanged += handler;
+                    this._Client.DownloadFileCompleted += handler2;
+                }
+            }
+        }
+
+        private void frmMain_Load(object sender, EventArgs e)
+        {
+            this.Client = new WebClient();
+            this.AppName = MyProject.Application.CommandLineArgs[0];
+            this.LatestVersionURL = MyProject.Application.CommandLineArgs[2];
+            long num2 = this.GetRemoteVersion();
+            long num = this.GetLocalVersion();
+            if (num2 > num)
+            {
+                this.Visible = true;
+                this.Web.Navigate("about:blank");
+                while (this.Web.ReadyState != WebBrowserReadyState.Complete)
+                {
+                    Application.DoEvents();
+                }
+                this.Web.Navigate(this.InfoURL.Replace("http://", string.Empty));
+            }
+            else
+            {
+                this.Close();
+            }
+        }
+
+        private long GetRemoteVersion()
+        {
+            try
+            {
+                string tempFileName = Path.GetTempFileName();
+                this.Client.DownloadFile(this.LatestVersionURL, tempFileName);
+                this.InfoURL = MyProject.Computer.FileSystem.ReadAllText(tempFileName).Split(new char[] { '\r' })[1];
+                this.DownloadURL = MyProject.Computer.FileSystem.ReadAllText(tempFileName).Split(new char[] { '\r' })[2];
+                return this.GetVersionLong(MyProject.Computer.FileSystem.ReadAllText(tempFileName).Split(new char[] { '\r' })[0]);
+            }
+            catch (Exception exception1)
+            {
+                ProjectData.SetProjectError(exception1);
+                ProjectData.ClearProjectError();
+                return long.MinValue;
+            }
+        }
+
+        private long GetLocalVersion()
+        {
+            try
+            {
+                return this.GetVersionLong(MyProject.Application.CommandLineArgs[1]);
+            }
+            catch (Exception exception1)
+            {
+                ProjectData.SetProjectError(exception1);
+                ProjectData.ClearProjectError();
+                return 0x7fffffffffffffffL;
+            }
+        }
+
+        private void WaitForWeb()
+        {
+            while (this.Web.ReadyState == WebBrowserReadyState.Complete)
+            {
+                MyProject.Application.DoEvents();
+            }
+        }
+
+        private bool DownloadAndExecute()
+        {
+            try
+            {
+                string path = Path.GetTempPath() + ".Downloading.mht";
+                MyProject.Computer.FileSystem.WriteAllBytes(path, My.Resources.Resources.Downloading, false);
+                this.Web.Navigate(path);
+            }
+            catch (Exception exception1)
+            {
+                ProjectData.SetProjectError(exception1);
+                ProjectData.ClearProjectError();
+                return false;
+            }
+            return true;
+        }
+
+        public long GetVersionLong(string VersionString)
+        {
+            double x = (((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[0]) * 1000.0) * 1000.0) * 1000.0) + ((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[1]) * 1000.0) * 1000.0);
+            return checked((long) Math.Round((double) ((x + ((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[2]) * 1000.0))) + Conversions.ToDouble(VersionString.Split(new char[] { '.' })[3]))));
+        }
+
+        public void Alert(string Text)
+        {
+            MessageBox.Show(Text, "ZalleRex Nómina", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+        }
+
+        private void Web_DocumentCompleted(object sender, WebBrowserDocumentCompletedEventArgs e)
+        {
+            this.Web.Document.Body.InnerHtml = this.Web.Document.Body.InnerHtml.Replace("[AppName]", this.AppName);
+        }
+
+        private void Web_Navigated(object sender, WebBrowserNavigatedEventArgs e)
+        {
+            MyProject.Application.DoEvents();
+            if (e.Url.ToString().ToLower().Contains(".downloading.mht"))
+            {
+                this.DownloadedPath = Path.GetTempFileName();
+                this.Client.DownloadFileAsync(new Uri(this.DownloadURL), this.DownloadedPath);
+            }
+        }
+
+        private void Web_Navigating(object sender, WebBrowserNavigatingEventArgs e)
+        {
+            if (this.BackCancel)
+            {
+                e.Cancel = true;
+            }
+            else if (e.Url.ToString().ToLower().Contains("[cancel]"))
+            {
+                this.Close();
+            }
+            else if (e.Url.ToString().ToLower().Contains("[download]"))
+            {
+                e.Cancel = true;
+                this.DownloadAndExecute();
+            }
+        }
+
+        private void Client_DownloadFileCompleted(object sender, AsyncCompletedEventArgs e)
+        {
+            string destinationFileName = this.DownloadedPath + ".exe";
+            MyProject.Computer.FileSystem.RenameFile(this.DownloadedPath, Path.GetFileName(destinationFileName));
+            MessageBox.Show("La descarga de la actualización ha terminado. El asistente de instalación se ejecutará ahora; asegúrese de que no existan programas " + this.AppName + " abiertos en ésta o en otras computadoras dentro de la red.", "Descarga completa.", MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
+            Process.Start(destinationFileName);
+            this.Close();
+        }
+
+        private void Client_DownloadProgressChanged(object sender, DownloadProgressChangedEventArgs e)
+        {
+            this.UpdateProgressBar(e.ProgressPercentage);
+        }
+
+        private void UpdateProgressBar(int ProgressPercentage)
+        {
+            try
+            {
+                this.Web.Document.GetElementById("ProgressBar").SetAttribute("WIDTH", checked(ProgressPercentage * 3).ToString());
+            }
+            catch (Exception exception1)
+            {
+                ProjectData.SetProjectError(exception1);
+                ProjectData.ClearProjectError();
+            }
+        }
+        [DebuggerHidden]
+        public bool PreFilterMessage(ref Message m)
+        {
+            Keys keys = (Keys) (((int) m.WParam) & 0xffff);
+            if ((((keys == Keys.BrowserBack) || (keys == Keys.BrowserFavorites)) || ((keys == Keys.BrowserForward) || (keys == Keys.BrowserHome))) || (((keys == Keys.BrowserRefresh) || (keys == Keys.BrowserStop)) || (keys == Keys.BrowserSearch)))
+            {
+                return true;
+            }
+            if (keys == Keys.Back)
+            {
+                this.BackCancel = m.Msg == 0x100;
+            }
+            else if (keys == Keys.F5)
+            {
+                if (m.Msg == 0x100)
+                {
+                    return true;
+                }
+            }
+            else if (keys == Keys.Escape)
+            {
+                base.DialogResult = DialogResult.Cancel;
+            }
+            else if (((m.Msg == 0x100) && MyProject.Computer.Keyboard.CtrlKeyDown) && (((keys != Keys.C) && (keys != Keys.V)) && (keys != Keys.X)))
+            {
+                return true;
+            }
+            return false;
+        }
+    }
+}

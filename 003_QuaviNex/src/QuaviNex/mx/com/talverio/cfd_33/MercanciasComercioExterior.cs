@@ -1,0 +1,26 @@
+using System;
+using System.CodeDom.Compiler;
+using System.ComponentModel;
+using System.Diagnostics;
+using System.Xml.Serialization;
+
+namespace QuaviNex.mx.com.talverio.cfd_33 {
+    [XmlType(Namespace="http://tempuri.org/")]
+    [Serializable]
+    [DebuggerStepThrough]
+    [DesignerCategory("code")]
+    [GeneratedCode("System.Xml", "4.8.4161.0")]
+    public class MercanciasComercioExterior {
+
+        private Mercancia1[] mercanciasField;
+        
+        public Mercancia1[] Mercancias {
+            get {
+                return mercanciasField;
+            }
+            set {
+                mercanciasField = value;
+            }
+        }
+    }
+}

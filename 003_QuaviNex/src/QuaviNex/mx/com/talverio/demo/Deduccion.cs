@@ -1,0 +1,68 @@
+using System;
+using System.Xml.Serialization;
+
+namespace QuaviNex.mx.com.talverio.demo
+{
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.4161.0")]
+    [System.SerializableAttribute()]
+    [System.Diagnostics.DebuggerStepThroughAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="https://cfd.talverio.com.mx")]
+    public class Deduccion {
+        
+        private string conceptoField;
+        
+        private string claveField;
+        
+        private int tipoDeduccionField;
+        
+        private double importeGravadoField;
+        
+        private double importeExentoField;
+
+        public string Concepto {
+            get {
+                return this.conceptoField;
+            }
+            set {
+                this.conceptoField = value;
+            }
+        }
+        
+        public string Clave {
+            get {
+                return this.claveField;
+            }
+            set {
+                this.claveField = value;
+            }
+        }
+        
+        public int TipoDeduccion {
+            get {
+                return this.tipoDeduccionField;
+            }
+            set {
+                this.tipoDeduccionField = value;
+            }
+        }
+        
+        public double ImporteGravado {
+            get {
+                return this.importeGravadoField;
+            }
+            set {
+                this.importeGravadoField = value;
+            }
+        }
+        
+        public double ImporteExento {
+            get {
+                return this.importeExentoField;
+            }
+            set {
+                this.importeExentoField = value;
+            }
+        }
+    }
+}
