@@ -1,0 +1,16 @@
+#!/usr/bin/env bash
+# Installs what a new Debian machine lacks, builds every part and runs all tests under Mono and Xvfb.
+set -euo pipefail
+cd "$(dirname "$0")"
+need=()
+command -v mono >/dev/null || need+=(mono-complete)
+command -v xvfb-run >/dev/null || need+=(xvfb xauth)
+[ -e /usr/lib/libgdiplus.so ] || [ -e /usr/lib/libgdiplus.so.0 ] || need+=(libgdiplus)
+ls /usr/lib/*/libsqlite3.so.0 >/dev/null 2>&1 || need+=(libsqlite3-0)
+if [ ${#need[@]} -gt 0 ]; then
+  apt-get update -q
+  DEBIAN_FRONTEND=noninteractive apt-get install -y -q "${need[@]}"
+fi
+export MONO_IOMAP=all
+dotnet build Payroll.slnx
+xvfb-run -a dotnet test Payroll.slnx --no-build
