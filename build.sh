@@ -13,4 +13,11 @@ if [ ${#need[@]} -gt 0 ]; then
 fi
 export MONO_IOMAP=all
 dotnet build Payroll.slnx
-xvfb-run -a dotnet test Payroll.slnx --no-build
+log=$(mktemp)
+status=0
+xvfb-run -a dotnet test Payroll.slnx --no-build 2>&1 | tee "$log" || status=$?
+# One plain closing line for all test projects.
+passed=$(grep -o 'Passed: *[0-9]*' "$log" | awk '{s+=$2} END {print s+0}')
+failed=$(grep -o 'Failed: *[0-9]*' "$log" | awk '{s+=$2} END {print s+0}')
+echo "$passed passed, $failed failed"
+exit $status
