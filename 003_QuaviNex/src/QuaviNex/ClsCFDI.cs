@@ -489,7 +489,7 @@ namespace QuaviNex
             }
         }
 
-        private string GetEmisorRegimenName(int value)
+        internal string GetEmisorRegimenName(int value)
         {
             switch (value)
             {
@@ -542,7 +542,7 @@ namespace QuaviNex
             }
         }
 
-        private string GetTipoContratoName(int value)
+        internal string GetTipoContratoName(int value)
         {
             switch (value)
             {
@@ -573,7 +573,7 @@ namespace QuaviNex
             }
         }
 
-        private string GetRegimenName(int value)
+        internal string GetRegimenName(int value)
         {
             switch (value)
             {

@@ -5,6 +5,7 @@ namespace QuaviNex.FacturaloProduccion {
     using System.Web.Services.Protocols;
     using System;
     using System.Xml.Serialization;
+    using QuaviNex.FacturaloPruebas;
     
     
     /// <remarks/>

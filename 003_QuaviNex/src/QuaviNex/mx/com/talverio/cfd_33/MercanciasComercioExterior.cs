@@ -3,6 +3,7 @@ using System.CodeDom.Compiler;
 using System.ComponentModel;
 using System.Diagnostics;
 using System.Xml.Serialization;
+using Mercancia1 = QuaviNex.mx.com.talverio.cfd.Mercancia;
 
 namespace QuaviNex.mx.com.talverio.cfd_33 {
     [XmlType(Namespace="http://tempuri.org/")]

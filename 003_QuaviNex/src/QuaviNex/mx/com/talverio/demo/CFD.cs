@@ -6,6 +6,7 @@ namespace QuaviNex.mx.com.talverio.demo {
     using System.Diagnostics;
     using System.Web.Services.Protocols;
     using System.ComponentModel;
+    using QuaviNex.mx.com.talverio.cfd;
     
     
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4161.0")]

@@ -1,5 +1,6 @@
 namespace QuaviNex.mx.com.talverio.demo {
     using System.Xml.Serialization;
+    using QuaviNex.mx.com.talverio.cfd;
     
     
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.4161.0")]
