@@ -26,7 +26,7 @@ Public Class frmAdvertising
                 Case EAdvertise.GalreMexMaster2
                     picAdvertising.Image = My.Resources.BannerTALDENEX2November2014
                 Case EAdvertise.BrinerelBestFriend
-                    picAdvertising.Image = My.Resources.BannerBrinerelBestFriendNovember2014
+                    picAdvertising.Image = My.Resources.BannerSergiosBestFriendNovember2014
             End Select
         End Set
     End Property

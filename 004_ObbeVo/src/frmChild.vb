@@ -168,6 +168,20 @@ Public Class frmChild
         WaitingForIE = False
     End Sub
 
+    ''' <summary>
+    ''' Liga la instancia de Internet Explorer del navegador a IE_BeforeNavigate2 e IE_DocumentComplete.
+    ''' Si el motor no da instancia ActiveX (Mono lanza NotSupportedException), IE queda en Nothing.
+    ''' </summary>
+    Public Sub AttachWebBrowser(ByVal Browser As WebBrowser)
+        Try
+            IE = CType(Browser.ActiveXInstance, InternetExplorer)
+            AddHandler IE.BeforeNavigate2, AddressOf IE_BeforeNavigate2
+            AddHandler IE.DocumentComplete, AddressOf IE_DocumentComplete
+        Catch ex As NotSupportedException
+            IE = Nothing
+        End Try
+    End Sub
+
     Private Sub AddPeriodTypeButtonsHandlers()
         AddHandler tsbFortnight.Click, AddressOf PeriodType_CheckedChanged
         AddHandler tsbMonth.Click, AddressOf PeriodType_CheckedChanged

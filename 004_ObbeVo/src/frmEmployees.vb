@@ -67,7 +67,7 @@ Public Class frmEmployees
         Dim frm As New frmModalWeb
         If Not (SelectedItem Is Nothing) Then
             If SelectedItem.SubItems(4).Text.Trim.ToLower = "activo" Then
-                frm.ShowDialog("Baja del empleado " & Me.Item(1), ClsPath.DeleteEmployee & "?id_empleado=" & SelectedItem.Tag.ToString, 2, 446, 304)
+                frm.ShowDialog("Baja del empleado " & Me.SelectedSubitemText(1), ClsPath.DeleteEmployee & "?id_empleado=" & SelectedItem.Tag.ToString, 2, 446, 304)
                 ' The dialog result is not checked, so the list is refreshed even when termination
                 ' is cancelled.
                 Me.UpdateList()

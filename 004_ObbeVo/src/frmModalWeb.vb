@@ -100,6 +100,19 @@ Public Class frmModalWeb : Implements IMessageFilter
         End If
     End Sub
 
+    ''' <summary>
+    ''' Liga la instancia de Internet Explorer del navegador a IE_BeforeNavigate2. Si el motor no da
+    ''' instancia ActiveX (Mono lanza NotSupportedException), IE queda en Nothing.
+    ''' </summary>
+    Public Sub AttachWebBrowser(ByVal Browser As WebBrowser)
+        Try
+            IE = CType(Browser.ActiveXInstance, InternetExplorer)
+            AddHandler IE.BeforeNavigate2, AddressOf IE_BeforeNavigate2
+        Catch ex As NotSupportedException
+            IE = Nothing
+        End Try
+    End Sub
+
     Public Overloads Function ShowDialog() As DialogResult
         Return MyBase.ShowDialog()
     End Function
