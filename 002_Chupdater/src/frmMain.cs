@@ -136,6 +136,7 @@ using System.Windows.Forms;
 
         private void frmMain_Load(object sender, EventArgs e)
         {
+            Application.AddMessageFilter(this);
             this.Client = new WebClient();
             this.AppName = MyProject.Application.CommandLineArgs[0];
             this.LatestVersionURL = MyProject.Application.CommandLineArgs[2];
