@@ -1,0 +1,99 @@
+Imports System.IO
+Imports System.Threading
+Imports System.Data.SQLite
+Imports ObbeVo
+
+''' <summary>
+''' The program under Xvfb: start to the main window, and an older company file upgraded on open.
+''' Runs the WinForms code on its own STA thread; dialogs are answered from a timer.
+''' </summary>
+Public Class ProgramTests
+
+    Private Shared Sub RunSta(ByVal Body As Action)
+        Dim Failure As Exception = Nothing
+        Dim T As New Thread(Sub()
+                                Try
+                                    Body()
+                                Catch ex As Exception
+                                    Failure = ex
+                                End Try
+                            End Sub)
+        T.SetApartmentState(ApartmentState.STA)
+        T.Start()
+        Assert.True(T.Join(TimeSpan.FromSeconds(90)), "timed out")
+        If Failure IsNot Nothing Then Throw New Exception("Failed on the UI thread", Failure)
+    End Sub
+
+    <Fact>
+    Public Sub StartsToTheMainWindowWithMenusAndLeftMenu()
+        Dim Seen As String = Nothing
+        RunSta(Sub()
+                   ' Once frmMain exists, closes it shortly after it is shown; Run returns when it closes.
+                   Dim Watcher As New Thread(Sub()
+                                                 Dim Until = DateTime.Now.AddSeconds(30)
+                                                 Do While ModCommon.MainForm Is Nothing AndAlso DateTime.Now < Until
+                                                     Thread.Sleep(20)
+                                                 Loop
+                                                 Dim Main = ModCommon.MainForm
+                                                 AddHandler Main.Shown, Sub()
+                                                                            Seen = Main.Text & "|" & String.Join(",", Main.mnuMain.Items.Cast(Of ToolStripItem).Select(Function(i) i.Name)) &
+                                                                                   "|" & Main.lvwLeftMenu.Items.Count & "|" & Main.pnlMenu.Visible & Main.pnlBottom.Visible
+                                                                            Main.BeginInvoke(New Action(AddressOf Main.Close))
+                                                                        End Sub
+                                             End Sub)
+                   Watcher.IsBackground = True
+                   Watcher.Start()
+                   Call New Global.ObbeVo.My.MyApplication().Run(New String() {})
+               End Sub)
+        Assert.Equal("ZalleRex Nómina|mnuFile,mnuView,mnuTools,mnuTables,mnuHelp|8|TrueTrue", Seen)
+    End Sub
+
+    <Fact>
+    Public Sub OpenDatabaseUpgradesAnOlderFileTo52AndOpensIt()
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(Folder)
+        Dim File As String = Path.Combine(Folder, "old.twn")
+        IO.File.WriteAllBytes(File, Global.ObbeVo.My.Resources._Default)
+        Using c As New SQLiteConnection("Data Source=" & File & ";Version=3;")
+            c.Open()
+            Call New SQLiteCommand("UPDATE Version SET Version=4.6; DROP TABLE twnom_vacaciones;", c).ExecuteNonQuery()
+        End Using
+
+        Dim Opened As Boolean, Version As Object = Nothing, Vacations As Object = Nothing, Shown As New List(Of String)
+        RunSta(Sub()
+                   Dim Main As New frmMain
+                   Main.Show()
+                   ' Logs in as ADMINISTRADOR (empty password) and closes any message box, such as the
+                   ' question whether to open this file at every start.
+                   Dim Answer As New System.Windows.Forms.Timer With {.Interval = 300}
+                   AddHandler Answer.Tick, Sub()
+                                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                   If TypeOf f Is frmAccess Then
+                                                       Shown.Add("access")
+                                                       DirectCast(f, frmAccess).txtName.Text = "ADMINISTRADOR"
+                                                       DirectCast(f, frmAccess).btnOK.PerformClick()
+                                                   ElseIf f.GetType().Name = "MessageBoxForm" Then
+                                                       Shown.Add("message")
+                                                       f.Close()
+                                                   End If
+                                               Next
+                                           End Sub
+                   Answer.Start()
+                   Opened = ClsDatabase.OpenDatabase(File)
+                   Answer.Stop()
+                   Version = ClsDatabase.ExecuteScalar("SELECT Version FROM Version", 0)
+                   Vacations = ClsDatabase.ExecuteScalar("SELECT COUNT(*) FROM sqlite_master WHERE name='twnom_vacaciones'", 0)
+                   If Opened Then ClsDatabase.CloseDatabase()
+                   Main.Close()
+               End Sub)
+        SQLiteConnection.ClearAllPools()
+        Directory.Delete(Folder, True)
+
+        ' The login, then only the question whether to open this file at every start: no alert.
+        Assert.Equal(New String() {"access", "message"}, Shown.Distinct().ToArray())
+        Assert.True(Opened)
+        Assert.Equal(5.2, CDbl(Version))
+        Assert.Equal(1L, CLng(Vacations))
+    End Sub
+
+End Class
