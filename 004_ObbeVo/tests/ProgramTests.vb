@@ -5,24 +5,8 @@ Imports ObbeVo
 
 ''' <summary>
 ''' The program under Xvfb: start to the main window, and an older company file upgraded on open.
-''' Runs the WinForms code on its own STA thread; dialogs are answered from a timer.
 ''' </summary>
 Public Class ProgramTests
-
-    Private Shared Sub RunSta(ByVal Body As Action)
-        Dim Failure As Exception = Nothing
-        Dim T As New Thread(Sub()
-                                Try
-                                    Body()
-                                Catch ex As Exception
-                                    Failure = ex
-                                End Try
-                            End Sub)
-        T.SetApartmentState(ApartmentState.STA)
-        T.Start()
-        Assert.True(T.Join(TimeSpan.FromSeconds(90)), "timed out")
-        If Failure IsNot Nothing Then Throw New Exception("Failed on the UI thread", Failure)
-    End Sub
 
     <Fact>
     Public Sub StartsToTheMainWindowWithMenusAndLeftMenu()
@@ -65,20 +49,16 @@ Public Class ProgramTests
                    Main.Show()
                    ' Logs in as ADMINISTRADOR (empty password) and closes any message box, such as the
                    ' question whether to open this file at every start.
-                   Dim Answer As New System.Windows.Forms.Timer With {.Interval = 300}
-                   AddHandler Answer.Tick, Sub()
-                                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                                   If TypeOf f Is frmAccess Then
-                                                       Shown.Add("access")
-                                                       DirectCast(f, frmAccess).txtName.Text = "ADMINISTRADOR"
-                                                       DirectCast(f, frmAccess).btnOK.PerformClick()
-                                                   ElseIf f.GetType().Name = "MessageBoxForm" Then
-                                                       Shown.Add("message")
-                                                       f.Close()
-                                                   End If
-                                               Next
-                                           End Sub
-                   Answer.Start()
+                   Dim Answer = Answering(Sub(f)
+                                              If TypeOf f Is frmAccess Then
+                                                  Shown.Add("access")
+                                                  DirectCast(f, frmAccess).txtName.Text = "ADMINISTRADOR"
+                                                  DirectCast(f, frmAccess).btnOK.PerformClick()
+                                              ElseIf IsMessageBox(f) Then
+                                                  Shown.Add("message")
+                                                  f.Close()
+                                              End If
+                                          End Sub)
                    Opened = ClsDatabase.OpenDatabase(File)
                    Answer.Stop()
                    Version = ClsDatabase.ExecuteScalar("SELECT Version FROM Version", 0)
