@@ -429,6 +429,7 @@ Partial Public Class ClsDatabase
         If Connection IsNot Nothing Then
             ConnectionClose()
             Connection.Dispose()
+            Connection = Nothing
         End If
 
         'Cerramos todos los formularios hijos.
