@@ -1,0 +1,130 @@
+Imports System.IO
+Imports System.Threading
+Imports System.Data.SQLite
+Imports ObbeVo
+
+''' <summary>
+''' The command-line modes /IE and /IPM, started through the program's own start
+''' (My.Application.Run with the arguments), on a company file in Data and an input file in
+''' Program/Temp that each test makes and deletes.
+''' </summary>
+Public Class CommandLineTests
+
+    Private Shared ReadOnly ExeFolder As String = Path.GetDirectoryName(GetType(frmMain).Assembly.Location)
+    Private Shared ReadOnly DataFolder As String = Path.Combine(ExeFolder, "Data")
+    Private Shared ReadOnly TempFolder As String = Path.Combine(ExeFolder, "Program", "Temp")
+
+    ' Two inactive fortnightly employees (inactive: the file opens behind the licence gate with
+    ' no licence), one inactive monthly employee, and two fortnights of the active year 2025.
+    Private Const CompanySql As String =
+        "INSERT INTO twnom_empleados (numero, nombre, tipo_calculo, activo, sueldo_base) VALUES (10, 'Ana', 1, 0, 1500), (11, 'Luis', 1, 0, 2500), (12, 'Eva', 0, 0, 9000);" &
+        "INSERT INTO twnom_periodos (id_periodo, tipo_calculo, dia_ingreso, mes_ingreso, ano_ingreso, dia_baja, mes_baja, ano_baja) VALUES (1, 1, 1, 1, 2025, 15, 1, 2025), (2, 1, 16, 1, 2025, 31, 1, 2025);" &
+        "UPDATE twnom_configuracion SET id_periodo_quincenal=1;"
+
+    ''' <summary>
+    ''' Writes the company file and the input file, runs ObbeVo.exe's start with Args on an STA
+    ''' thread with Answer handed every open form, and deletes both files after.
+    ''' </summary>
+    Private Shared Sub RunProgram(ByVal Args As String(), ByVal InputLines As String, ByVal Answer As Action(Of Form), Optional ByVal After As Action(Of String) = Nothing)
+        Directory.CreateDirectory(DataFolder)
+        Directory.CreateDirectory(TempFolder)
+        Dim Company = Path.Combine(DataFolder, Args(1))
+        Dim Input = Path.Combine(TempFolder, Args(4))
+        File.WriteAllBytes(Company, Global.ObbeVo.My.Resources._Default)
+        Using c As New SQLiteConnection("Data Source=" & Company & ";Version=3;")
+            c.Open()
+            Call New SQLiteCommand(CompanySql, c).ExecuteNonQuery()
+        End Using
+        File.WriteAllText(Input, InputLines)
+        Try
+            RunSta(Sub()
+                       ' As at a fresh start: no connection or main window left by an earlier test.
+                       Dim Before = {ClsDatabase.Connection, ModCommon.MainForm}
+                       ClsDatabase.Connection = Nothing
+                       Dim Timer = Answering(Answer)
+                       Try
+                           ' The thread's My.Application (the one GetArgument reads) runs the program.
+                           Global.ObbeVo.My.MyProject.Application.Run(Args)
+                       Finally
+                           Timer.Stop()
+                           ClsDatabase.Connection = Before(0)
+                           ModCommon.MainForm = Before(1)
+                       End Try
+                   End Sub)
+            If After IsNot Nothing Then After(Company)
+        Finally
+            SQLiteConnection.ClearAllPools()
+            File.Delete(Company)
+            File.Delete(Input)
+            If Directory.Exists(Path.Combine(ExeFolder, "Backup")) Then
+                For Each Backup In Directory.GetFiles(Path.Combine(ExeFolder, "Backup"), Path.GetFileNameWithoutExtension(Args(1)) & " *")
+                    File.Delete(Backup)
+                Next
+            End If
+        End Try
+    End Sub
+
+    Private Shared Function Text(ByVal f As Form) As String
+        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+    End Function
+
+    Private Shared Function Scalar(ByVal Company As String, ByVal Sql As String) As String
+        Using c As New SQLiteConnection("Data Source=" & Company & ";Version=3;")
+            c.Open()
+            Return String.Join(",", From r In New SQLiteCommand(Sql, c).ExecuteReader().Cast(Of Common.DbDataRecord)() Select CStr(r(0)))
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Answers Yes to the question, closes every other message box, and once Done says so closes
+    ''' the main window; Seen logs each message's first words and each other form shown.
+    ''' </summary>
+    Private Shared Function Answerer(ByVal Seen As List(Of String), ByVal Other As Func(Of Form, Boolean)) As Action(Of Form)
+        Return Sub(f)
+                   If IsMessageBox(f) Then
+                       Seen.Add(String.Join(" ", Text(f).Split(" "c).Take(4)))
+                       f.DialogResult = DialogResult.Yes
+                   ElseIf TypeOf f Is frmMain Then
+                       If Seen.Contains("done") Then f.Close()
+                   ElseIf Other(f) Then
+                       Seen.Add("done")
+                   End If
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub ImportEmployeesChecksConfirmsCountsLicencesAndOpensTheImportPage()
+        Dim Seen As New List(Of String)
+        ' Both employees of the file are already in the company file: no new licence needed.
+        RunProgram({"/ie", "cmdline-ie.twn", "administrador", "~~~~~~", "empleados.txt"},
+                   "Numero" & vbTab & "Nombre" & vbLf & "10" & vbTab & "Ana" & vbLf & "11" & vbTab & "Luis" & vbLf,
+                   Answerer(Seen, Function(f)
+                                      If TypeOf f IsNot frmModalWeb Then Return False
+                                      Seen.Add(f.Text)
+                                      f.Close()
+                                      Return True
+                                  End Function))
+        Assert.Equal({"Está a punto de", "Importación de empleados desde ZalleRex Reloj Checador", "done"}, Seen.Distinct().ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ImportEmployeesRefusesMoreNewEmployeesThanLicences()
+        Dim Seen As New List(Of String)
+        ' Employee 13 is new and this machine has no licence: it does not fit.
+        RunProgram({"/IE", "cmdline-lic.twn", "ADMINISTRADOR", "~~~~~~", "empleados.txt"},
+                   "Numero" & vbTab & "Nombre" & vbLf & "10" & vbTab & "Ana" & vbLf & "13" & vbTab & "Nuevo" & vbLf,
+                   Sub(f)
+                       If IsMessageBox(f) Then
+                           Seen.Add(String.Join(" ", Text(f).Split(" "c).Take(4)))
+                           f.DialogResult = DialogResult.Yes
+                       ElseIf TypeOf f Is frmMain AndAlso Seen.Distinct().Count = 2 Then
+                           f.Close()
+                       ElseIf TypeOf f Is frmModalWeb Then
+                           Seen.Add("import page")
+                           f.Close()
+                       End If
+                   End Sub)
+        Assert.Equal({"Está a punto de", "No hay licencias suficientes"}, Seen.Distinct().ToArray())
+    End Sub
+
+End Class
