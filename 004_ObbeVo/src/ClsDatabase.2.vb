@@ -510,7 +510,7 @@ Partial Public Class ClsDatabase
 
         'Si la ruta contiene %data%, la sustituimos por la ruta de datos
         If DefaultDatabase.ToLower.Contains("%data%") Then
-            DefaultDatabase = DefaultDatabase.ToLower.Replace("%data%", ClsPath.Data)
+            DefaultDatabase = Replace(DefaultDatabase, "%data%\", ClsPath.Data & IO.Path.DirectorySeparatorChar, Compare:=CompareMethod.Text)
         End If
 
         'Revisamos si la base de datos de default existe antes de llamar a openfile.
