@@ -91,7 +91,10 @@ Public Class ClsTools
         Try
             ' The product name is quoted because it may contain spaces. A failure to launch is
             ' ignored.
-            Process.Start(ClsPath.Data & "\..\Chupdater.exe", """" & My.Application.Info.ProductName & """ " & My.Application.Info.Version.ToString & " http://updates.example/update/lastversion2.php")
+            ' The version file's address may be set in config.ini (UpdateUrl).
+            Dim UpdateUrl As String = ReadPrivateProfileString("UpdateUrl")
+            If UpdateUrl = PRIVATE_PROFILES_STRING_NOT_FOUND Then UpdateUrl = "http://updates.example/update/lastversion2.php"
+            Process.Start(ClsPath.Data & "\..\Chupdater.exe", """" & My.Application.Info.ProductName & """ " & My.Application.Info.Version.ToString & " " & UpdateUrl)
         Catch ex As Exception
 
         End Try
