@@ -165,4 +165,141 @@ Public Class ScreenTests
         Assert.Equal("Clave|Clave SAT|Concepto|Tipo|Gravable|" & vbCrLf & String.Join(vbCrLf, Expected) & vbCrLf, Copied.Replace(vbTab, "|"))
     End Sub
 
+    ''' <summary>Clicks after the timer's tick has returned, so a dialog it opens is answered too.</summary>
+    Private Shared Sub ClickLater(ByVal b As Control)
+        b.BeginInvoke(New Action(Sub() DirectCast(b, IButtonControl).PerformClick()))
+    End Sub
+
+    Private Shared Function Scalar(ByVal Query As String) As String
+        Return ClsDatabase.ExecuteScalar(Query, "").ToString
+    End Function
+
+    <Fact>
+    Public Sub UsersNewAndEditThroughTheUserDialogAndCopy()
+        Dim States As New List(Of String), Prefilled As String = Nothing, Added As String() = Nothing, Stored As String = Nothing
+        Dim Edited As String() = Nothing, Copied As String = Nothing
+        WithCompany(Nothing,
+                    Sub(Main, File)
+                        Dim Child = DirectCast(OpenScreen(Main, 3), frmUsers)
+                        Dim Done As New HashSet(Of Form)
+                        ' New: a taken name and differing passwords keep Aceptar off.
+                        Reply = Sub(f)
+                                    If TypeOf f Is frmUser AndAlso Done.Add(f) Then
+                                        Dim u = DirectCast(f, frmUser)
+                                        For Each Entry In {"ADMINISTRADOR|x1|x1", "Ana|x1|x2", "Ana|x1|x1"}
+                                            Dim v = Entry.Split("|"c)
+                                            u.txtName.Text = v(0) : u.txtPassword.Text = v(1) : u.txtPassword2.Text = v(2)
+                                            States.Add(Entry & "=" & u.btnOK.Enabled)
+                                        Next
+                                        u.txtComment.Text = "Caja"
+                                        ClickLater(u.btnOK)
+                                    End If
+                                End Sub
+                        Button(Child, "&Nuevo usuario").PerformClick()
+                        Added = Rows(Child)
+                        Stored = Scalar("SELECT Name || '|' || Password || '|' || Comment FROM User WHERE Name = 'ANA'")
+                        ' Edit: the dialog comes filled; an empty password is confirmed first.
+                        Child.lvwMain.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "ANA").Selected = True
+                        Reply = Sub(f)
+                                    If TypeOf f Is frmUser AndAlso Done.Add(f) Then
+                                        Dim u = DirectCast(f, frmUser)
+                                        Prefilled = u.txtName.Text & "|" & u.txtPassword.Text & "|" & u.txtPassword2.Text & "|" & u.txtComment.Text
+                                        u.txtPassword.Text = "" : u.txtPassword2.Text = "" : u.txtComment.Text = "Nómina"
+                                        ClickLater(u.btnOK)
+                                    ElseIf IsMessageBox(f) AndAlso Done.Add(f) Then
+                                        Shown.Add(MessageText(f))
+                                        f.DialogResult = DialogResult.Yes
+                                    End If
+                                End Sub
+                        Button(Child, "&Editar usuario").PerformClick()
+                        Edited = Rows(Child)
+                        Button(Child, "&Copiar").PerformClick()
+                        Copied = Clipboard.GetText()
+                    End Sub)
+        Assert.Equal({"ADMINISTRADOR|x1|x1=False", "Ana|x1|x2=False", "Ana|x1|x1=True"}, States)
+        Assert.Equal({"ADMINISTRADOR|Administrador del sistema", "ANA|Caja"}, Added)
+        Assert.Equal("ANA|x1|Caja", Stored)
+        Assert.Equal("ANA|x1|x1|Caja", Prefilled)
+        Assert.Equal({"¿Confirma que desea dejar la contraseña de este usuario vacía?"}, Shown)
+        Assert.Equal({"ADMINISTRADOR|Administrador del sistema", "ANA|Nómina"}, Edited)
+        Assert.Equal("Nombre de usuario|Comentario|" & vbCrLf & "ADMINISTRADOR|Administrador del sistema" & vbCrLf & "ANA|Nómina" & vbCrLf, Copied.Replace(vbTab, "|"))
+    End Sub
+
+    <Theory>
+    <InlineData("ADMINISTRADOR", "El usuario ADMINISTRADOR no puede ser borrado.", "ADMINISTRADOR|ANA")>
+    <InlineData("ANA", "¿Está seguro que desea borrar al usuario ANA?", "ADMINISTRADOR")>
+    Public Sub UsersDeleteAllButAdministrador(ByVal Name As String, ByVal Message As String, ByVal Left As String)
+        Dim Listed As String = Nothing
+        WithCompany(Sub(File) Sql(File, "INSERT INTO User (Name, Password, Comment) VALUES (@p0, @p1, @p2)", "ANA", "", ""),
+                    Sub(Main, File)
+                        Dim Child = DirectCast(OpenScreen(Main, 3), frmUsers)
+                        Child.lvwMain.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = Name).Selected = True
+                        Reply = Sub(f)
+                                    If IsMessageBox(f) Then Shown.Add(MessageText(f)) : f.DialogResult = DialogResult.Yes
+                                End Sub
+                        Button(Child, "&Borrar usuario").PerformClick()
+                        Listed = String.Join("|", Child.lvwMain.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                    End Sub)
+        Assert.Equal({Message}, Shown)
+        Assert.Equal(Left, Listed)
+    End Sub
+
+    Private Shared ReadOnly Kinds As String() = {"W|2|semanal|1|7", "F|1|quincenal|1|15", "M|0|mensual|1|31"}
+
+    ''' <summary>Periods of the letters in Types (W, F, M), made the current ones of 2025, the active year.</summary>
+    Private Shared Sub AddPeriods(ByVal File As String, ByVal Types As String)
+        For Each k In Kinds.Select(Function(x) x.Split("|"c)).Where(Function(x) Types.Contains(x(0)))
+            Sql(File, "INSERT INTO twnom_periodos (tipo_calculo, dia_ingreso, mes_ingreso, ano_ingreso, dia_baja, mes_baja, ano_baja) VALUES (@p0, @p1, 1, 2025, @p2, 1, 2025)", CInt(k(1)), CInt(k(3)), CInt(k(4)))
+            Sql(File, "UPDATE twnom_configuracion SET id_periodo_" & k(2) & " = (SELECT MAX(id_periodo) FROM twnom_periodos) WHERE activo")
+        Next
+    End Sub
+
+    ''' <summary>An active employee of each type in Types (once the file is open: no licence here).</summary>
+    Private Shared Sub AddActive(ByVal File As String, ByVal Types As String)
+        For Each k In Kinds.Select(Function(x) x.Split("|"c)).Where(Function(x) Types.Contains(x(0)))
+            AddEmployee(File, CInt(k(1)) + 1, k(2), 1, CInt(k(1)), 1)
+        Next
+    End Sub
+
+    Private Shared Function PeriodButtons(ByVal Child As frmChild) As String
+        Return String.Join(" ", {Child.tsbWeek, Child.tsbFortnight, Child.tsbMonth}.Select(Function(b) b.Name.Substring(3) & If(b.Enabled, If(b.Checked, "*", "+"), "-")))
+    End Function
+
+    ' A screen enables the types with a current period of the active year; with the employees
+    ' requirement (as Payroll and Reports set it) only those with active employees too.
+    <Theory>
+    <InlineData("", "", False, "Week- Fortnight- Month-")>
+    <InlineData("M", "", False, "Week- Fortnight- Month*")>
+    <InlineData("WM", "", True, "Week- Fortnight- Month-")>
+    <InlineData("WM", "WF", True, "Week* Fortnight- Month-")>
+    <InlineData("WFM", "M", True, "Week- Fortnight- Month*")>
+    Public Sub PeriodTypeButtonsEnableFromPeriodsAndEmployees(ByVal Types As String, ByVal Active As String, ByVal RequireEmployees As Boolean, ByVal Expected As String)
+        Dim Seen As String = Nothing
+        WithCompany(Sub(File) AddPeriods(File, Types),
+                    Sub(Main, File)
+                        AddActive(File, Active)
+                        Dim Child = OpenScreen(Main, 0)
+                        Child.PeriodButtonEnabledsRequireEmployees = RequireEmployees
+                        Seen = PeriodButtons(Child)
+                    End Sub)
+        Assert.Equal(Expected, Seen)
+    End Sub
+
+    <Fact>
+    Public Sub PeriodTypeChoiceStaysOneAndCarriesToTheNextScreen()
+        Dim Seen As New List(Of String)
+        WithCompany(Sub(File) AddPeriods(File, "WFM"),
+                    Sub(Main, File)
+                        Dim Child = OpenScreen(Main, 0)
+                        Child.tsbWeek.PerformClick()
+                        Seen.Add(PeriodButtons(Child) & " " & Child.CurrentSelectedPeriodType.ToString)
+                        Child.tsbWeek.PerformClick()
+                        Seen.Add(PeriodButtons(Child))
+                        Seen.Add(PeriodButtons(OpenScreen(Main, 1)))
+                        Main.LastChild.tsbFortnight.PerformClick()
+                    End Sub)
+        ' A click checks one type only; clicking it again keeps it; the next screen starts on it.
+        Assert.Equal({"Week* Fortnight+ Month+ Week", "Week* Fortnight+ Month+", "Week* Fortnight+ Month+"}, Seen)
+    End Sub
+
 End Class
