@@ -302,4 +302,94 @@ Public Class ScreenTests
         Assert.Equal({"Week* Fortnight+ Month+ Week", "Week* Fortnight+ Month+", "Week* Fortnight+ Month+"}, Seen)
     End Sub
 
+    <Theory>
+    <InlineData("WM", ClsPeriod.EPeriodType.Fortnight, DialogResult.OK, "Week* Fortnight- Month+", ClsPeriod.EPeriodType.Week)>
+    <InlineData("WFM", ClsPeriod.EPeriodType.Month, DialogResult.OK, "Week+ Fortnight+ Month*", ClsPeriod.EPeriodType.Month)>
+    <InlineData("F", ClsPeriod.EPeriodType.None, DialogResult.Cancel, "Week- Fortnight* Month-", ClsPeriod.EPeriodType.None)>
+    Public Sub PeriodTypePickerOffersTheTypesWithPeriods(ByVal Types As String, ByVal Selected As ClsPeriod.EPeriodType, ByVal Answer As DialogResult, ByVal Offered As String, ByVal Expected As ClsPeriod.EPeriodType)
+        Dim Seen As String = Nothing, Chosen As ClsPeriod.EPeriodType
+        WithCompany(Sub(File) AddPeriods(File, Types),
+                    Sub(Main, File)
+                        Reply = Sub(f)
+                                    If TypeOf f Is frmPeriodType AndAlso Seen Is Nothing Then
+                                        Dim p = DirectCast(f, frmPeriodType)
+                                        Seen = String.Join(" ", {p.radWeek, p.radFortnight, p.radMonth}.Select(Function(r) r.Name.Substring(3) & If(r.Enabled, If(r.Checked, "*", "+"), "-")))
+                                        ClickLater(If(Answer = DialogResult.OK, p.btnOK, p.btnCancel))
+                                    End If
+                                End Sub
+                        Using Picker As New frmPeriodType
+                            Chosen = Picker.GetEditPeriodType("Tipo:", Selected)
+                        End Using
+                    End Sub)
+        Assert.Equal(Offered, Seen)
+        Assert.Equal(Expected, Chosen)
+    End Sub
+
+    <Theory>
+    <InlineData(DialogResult.OK, 3, "2025-03-04 00:00")>
+    <InlineData(DialogResult.Cancel, 0, "")>
+    Public Sub ReceiptsAndDatePickersGiveTheChoiceOrNothingOnCancel(ByVal Answer As DialogResult, ByVal Receipts As Integer, ByVal Day As String)
+        Dim Count As Integer = -1, Picked As Date? = Nothing, Prompt As String = Nothing
+        RunSta(Sub()
+                   Dim Timer = Answering(Sub(f)
+                                             If TypeOf f Is frmReceiptsPerSheets Then
+                                                 DirectCast(f, frmReceiptsPerSheets).nudReceipts.Value = 3
+                                                 f.DialogResult = Answer
+                                             ElseIf TypeOf f Is frmDateSelector Then
+                                                 Prompt = DirectCast(f, frmDateSelector).lblNotice.Text
+                                                 DirectCast(f, frmDateSelector).dateTimePickerValue.Value = New Date(2025, 3, 4, 10, 30, 0)
+                                                 f.DialogResult = Answer
+                                             End If
+                                         End Sub)
+                   Count = frmReceiptsPerSheets.GetReceiptsPerSheets()
+                   Picked = frmDateSelector.Ask(Nothing, "Ingrese la fecha de pago")
+                   Timer.Stop()
+               End Sub)
+        Assert.Equal(Receipts, Count)
+        Assert.Equal("Ingrese la fecha de pago", Prompt)
+        Assert.Equal(Day, If(Picked.HasValue, Picked.Value.ToString("yyyy-MM-dd HH:mm"), ""))
+    End Sub
+
+    ' Malformed keys: wrong kind letter, a zero where a digit goes, 4th and 10th characters
+    ' differing, a check part the rule never makes (it has no zeros), and a short key.
+    <Theory>
+    <InlineData("AXCDE1FGHD12345", True, "Licencia incorrecta.")>
+    <InlineData("ALCDE0FGHD12345", True, "Licencia incorrecta.")>
+    <InlineData("ALCDE1FGHZ12345", True, "Licencia incorrecta.")>
+    <InlineData("AQCDE1FGHD00000", True, "Licencia incorrecta.")>
+    <InlineData("ALCDE1FGH", False, Nothing)>
+    Public Sub ProductKeyRefusesMalformedKeys(ByVal Key As String, ByVal CanAdd As Boolean, ByVal Message As String)
+        Dim Addable As Boolean?, Licences As Integer = -1
+        RunSta(Sub()
+                   Dim Main As New frmMain
+                   Main.Show()
+                   Dim Done As Boolean
+                   Dim Timer = Answering(Sub(f)
+                                             If IsMessageBox(f) Then
+                                                 Shown.Add(MessageText(f))
+                                                 f.Close()
+                                             ElseIf TypeOf f Is frmProductKey AndAlso Not Done Then
+                                                 Done = True
+                                                 Dim k = DirectCast(f, frmProductKey)
+                                                 k.radInputByHand.Checked = True
+                                                 k.txtLicensePart1.Text = Key.Substring(0, 5)
+                                                 k.txtLicensePart2.Text = Key.Substring(5, 4)
+                                                 k.txtLicensePart3.Text = Key.Substring(9)
+                                                 Addable = k.btnOK.Enabled
+                                                 If Addable Then ClickLater(k.btnOK)
+                                             ElseIf TypeOf f Is frmProductKey AndAlso Not Application.OpenForms.Cast(Of Form).Any(AddressOf IsMessageBox) Then
+                                                 f.Close()
+                                             End If
+                                         End Sub)
+                   Main.mnuProductKey.PerformClick()
+                   Timer.Stop()
+                   Licences = frmProductKey.GetLicensesFromRegistry().Count
+                   Main.Close()
+                   ModCommon.MainForm = Nothing
+               End Sub)
+        Assert.Equal(CanAdd, Addable)
+        Assert.Equal(If(Message Is Nothing, New String() {}, {Message}), Shown)
+        Assert.Equal(0, Licences)
+    End Sub
+
 End Class
