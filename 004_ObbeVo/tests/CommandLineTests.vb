@@ -82,7 +82,7 @@ Public Class CommandLineTests
     Private Shared Function Answerer(ByVal Seen As List(Of String), ByVal Other As Func(Of Form, Boolean)) As Action(Of Form)
         Return Sub(f)
                    If IsMessageBox(f) Then
-                       Seen.Add(String.Join(" ", Text(f).Split(" "c).Take(4)))
+                       Seen.Add(String.Join(" ", Text(f).Split(" "c).Take(8)))
                        f.DialogResult = DialogResult.Yes
                    ElseIf TypeOf f Is frmMain Then
                        If Seen.Contains("done") Then f.Close()
@@ -104,7 +104,7 @@ Public Class CommandLineTests
                                       f.Close()
                                       Return True
                                   End Function))
-        Assert.Equal({"Está a punto de", "Importación de empleados desde ZalleRex Reloj Checador", "done"}, Seen.Distinct().ToArray())
+        Assert.Equal({"Está a punto de importar información de empleados", "Importación de empleados desde ZalleRex Reloj Checador", "done"}, Seen.Distinct().ToArray())
     End Sub
 
     <Fact>
@@ -115,7 +115,7 @@ Public Class CommandLineTests
                    "Numero" & vbTab & "Nombre" & vbLf & "10" & vbTab & "Ana" & vbLf & "13" & vbTab & "Nuevo" & vbLf,
                    Sub(f)
                        If IsMessageBox(f) Then
-                           Seen.Add(String.Join(" ", Text(f).Split(" "c).Take(4)))
+                           Seen.Add(String.Join(" ", Text(f).Split(" "c).Take(8)))
                            f.DialogResult = DialogResult.Yes
                        ElseIf TypeOf f Is frmMain AndAlso Seen.Distinct().Count = 2 Then
                            f.Close()
@@ -124,7 +124,48 @@ Public Class CommandLineTests
                            f.Close()
                        End If
                    End Sub)
-        Assert.Equal({"Está a punto de", "No hay licencias suficientes"}, Seen.Distinct().ToArray())
+        Assert.Equal({"Está a punto de importar información de empleados", "No hay licencias suficientes para importar a los"}, Seen.Distinct().ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ImportPeriodMovementsFillsThePeriodChoiceFromTheOpenFile()
+        Dim Seen As New List(Of String)
+        ' OK would wait for the web page without end under Mono: the test stops before it.
+        RunProgram({"/IPM", "cmdline-ipm.twn", "ADMINISTRADOR", "~~~~~~", "incidencias.txt"},
+                   "Numero" & vbTab & "Faltas" & vbLf & "10" & vbTab & "1" & vbLf & "11" & vbTab & "0" & vbLf,
+                   Sub(f)
+                       If IsMessageBox(f) Then
+                           Seen.Add(Text(f))
+                           f.Close()
+                       ElseIf TypeOf f Is frmMain AndAlso Seen.Count > 0 Then
+                           f.Close()
+                       ElseIf TypeOf f Is frmImporterPeriodMovements Then
+                           Dim d = DirectCast(f, frmImporterPeriodMovements)
+                           Seen.Add(d.cbxFortnight.Enabled & "," & d.cbxMonth.Enabled & "," & d.cbxWeek.Enabled & "|" & d.cbxFortnight.Items.Count & "|" & d.cbxFortnight.Text)
+                           f.Close()
+                       End If
+                   End Sub)
+        Assert.Equal({"True,False,False|2|" & #1/1/2025#.ToString("d MMMM yyyy") & "   al   " & #1/15/2025#.ToString("d MMMM yyyy")}, Seen.Distinct().ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ImportPeriodMovementsRefusesAFileMixingPayTypes()
+        Dim Seen As New List(Of String)
+        ' Employee 10 is paid by fortnight, employee 12 by month.
+        RunProgram({"/IPM", "cmdline-mix.twn", "ADMINISTRADOR", "~~~~~~", "incidencias.txt"},
+                   "Numero" & vbTab & "Faltas" & vbLf & "10" & vbTab & "1" & vbLf & "12" & vbTab & "0" & vbLf,
+                   Sub(f)
+                       If IsMessageBox(f) Then
+                           Seen.Add(String.Join(" ", Text(f).Split(" "c).Take(8)))
+                           f.Close()
+                       ElseIf TypeOf f Is frmMain AndAlso Seen.Count > 0 Then
+                           f.Close()
+                       ElseIf TypeOf f Is frmImporterPeriodMovements Then
+                           Seen.Add("period choice")
+                           f.Close()
+                       End If
+                   End Sub)
+        Assert.Equal({"No es posible insertar incidencias, todos los empleados"}, Seen.Distinct().ToArray())
     End Sub
 
 End Class
