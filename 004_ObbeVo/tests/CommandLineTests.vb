@@ -168,4 +168,22 @@ Public Class CommandLineTests
         Assert.Equal({"No es posible insertar incidencias, todos los empleados"}, Seen.Distinct().ToArray())
     End Sub
 
+    <Fact>
+    Public Sub WrongPasswordStopsAtTheAlertBeforeTheFileIsUsed()
+        ' OpenDatabase ends the process after this alert (End), so the program runs as its own
+        ' mono process; it is stopped after 15 s on the alert. The backup that follows a good
+        ' login (see the /IE test's file) is never made.
+        Dim Company = Path.Combine(DataFolder, "cmdline-pw.twn")
+        File.WriteAllBytes(Company, Global.ObbeVo.My.Resources._Default)
+        Dim Backups = Function() Directory.GetFiles(Path.Combine(ExeFolder, "Backup"), "cmdline-pw *").Length
+        Directory.CreateDirectory(Path.Combine(ExeFolder, "Backup"))
+        Dim P = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(ExeFolder, "ObbeVo.exe") & """ /IE cmdline-pw.twn ADMINISTRADOR WRONG empleados.txt") With {.UseShellExecute = False})
+        Dim Ended = P.WaitForExit(15000)
+        If Not Ended Then P.Kill()
+        P.WaitForExit()
+        File.Delete(Company)
+        Assert.False(Ended)
+        Assert.Equal(0, Backups())
+    End Sub
+
 End Class
