@@ -318,6 +318,22 @@ Public Class TablesAndMovementsTests
     End Function
 
     ''' <summary>
+    ''' Every listed employee with a selected period of their pay type gets their base salary
+    ''' (inserted or updated); the weekly one is skipped with the code's warning.
+    ''' </summary>
+    <Fact>
+    Public Sub AssignSalaryGivesListedEmployeesTheirBaseSalary()
+        Dim Rows As String = Nothing, Shown As List(Of String) = Nothing
+        WithMovements(Sub(Child, Messages)
+                          Button(Child, "Asignar sueldos").PerformClick()
+                          Rows = SalaryRows()
+                          Shown = Messages
+                      End Sub)
+        Assert.Equal("1:1:1500.0:001 3:1:2000.0:", Rows)
+        Assert.Equal(New String() {"No hay periodo semanal seleccionado. No se asignará sueldo a los empleados de tipo de pago semanal.", "Proceso completado."}, Shown)
+    End Sub
+
+    ''' <summary>
     ''' Removing the salary sets it to the token 0.001 (inserting the row when missing); an employee
     ''' whose pay type has no selected period is refused.
     ''' </summary>
