@@ -12,6 +12,7 @@ Public Class ProgramTests
     Public Sub StartsToTheMainWindowWithMenusAndLeftMenu()
         Dim Seen As String = Nothing
         RunSta(Sub()
+                   ModCommon.MainForm = Nothing
                    ' Once frmMain exists, closes it shortly after it is shown; Run returns when it closes.
                    Dim Watcher As New Thread(Sub()
                                                  Dim Until = DateTime.Now.AddSeconds(30)
