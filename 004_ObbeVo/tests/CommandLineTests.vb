@@ -23,11 +23,14 @@ Public Class CommandLineTests
 
     ''' <summary>
     ''' Writes the company file and the input file, runs ObbeVo.exe's start with Args on an STA
-    ''' thread with Answer handed every open form, and deletes both files after.
+    ''' thread with Answer handed every open form (or, given Outside, as its own mono process on
+    ''' the test's display, handed to Outside with the company file and killed after), and
+    ''' deletes both files and their backups after.
     ''' </summary>
-    Private Shared Sub RunProgram(ByVal Args As String(), ByVal InputLines As String, ByVal Answer As Action(Of Form), Optional ByVal After As Action(Of String) = Nothing)
-        Directory.CreateDirectory(DataFolder)
-        Directory.CreateDirectory(TempFolder)
+    Private Shared Sub RunProgram(ByVal Args As String(), ByVal InputLines As String, ByVal Answer As Action(Of Form), Optional ByVal Outside As Action(Of Process, String) = Nothing)
+        For Each Folder In {DataFolder, TempFolder, Path.Combine(ExeFolder, "Backup")}
+            Directory.CreateDirectory(Folder)
+        Next
         Dim Company = Path.Combine(DataFolder, Args(1))
         Dim Input = Path.Combine(TempFolder, Args(4))
         File.WriteAllBytes(Company, Global.ObbeVo.My.Resources._Default)
@@ -36,31 +39,36 @@ Public Class CommandLineTests
             Call New SQLiteCommand(CompanySql, c).ExecuteNonQuery()
         End Using
         File.WriteAllText(Input, InputLines)
+        Dim P As Process = Nothing
         Try
-            RunSta(Sub()
-                       ' As at a fresh start: no connection or main window left by an earlier test.
-                       Dim Before = {ClsDatabase.Connection, ModCommon.MainForm}
-                       ClsDatabase.Connection = Nothing
-                       Dim Timer = Answering(Answer)
-                       Try
-                           ' The thread's My.Application (the one GetArgument reads) runs the program.
-                           Global.ObbeVo.My.MyProject.Application.Run(Args)
-                       Finally
-                           Timer.Stop()
-                           ClsDatabase.Connection = Before(0)
-                           ModCommon.MainForm = Before(1)
-                       End Try
-                   End Sub)
-            If After IsNot Nothing Then After(Company)
+            If Outside IsNot Nothing Then
+                P = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(ExeFolder, "ObbeVo.exe") & """ " & String.Join(" ", Args)) With {.UseShellExecute = False})
+                Outside(P, Company)
+            Else
+                RunSta(Sub()
+                           ' As at a fresh start: no connection or main window left by an earlier test.
+                           Dim Before = {ClsDatabase.Connection, ModCommon.MainForm}
+                           ClsDatabase.Connection = Nothing
+                           Dim Timer = Answering(Answer)
+                           Try
+                               ' The thread's My.Application (the one GetArgument reads) runs the program.
+                               Global.ObbeVo.My.MyProject.Application.Run(Args)
+                           Finally
+                               Timer.Stop()
+                               ClsDatabase.Connection = Before(0)
+                               ModCommon.MainForm = Before(1)
+                           End Try
+                       End Sub)
+            End If
         Finally
+            If P IsNot Nothing AndAlso Not P.HasExited Then P.Kill()
+            If P IsNot Nothing Then P.WaitForExit()
             SQLiteConnection.ClearAllPools()
             File.Delete(Company)
             File.Delete(Input)
-            If Directory.Exists(Path.Combine(ExeFolder, "Backup")) Then
-                For Each Backup In Directory.GetFiles(Path.Combine(ExeFolder, "Backup"), Path.GetFileNameWithoutExtension(Args(1)) & " *")
-                    File.Delete(Backup)
-                Next
-            End If
+            For Each Backup In Directory.GetFiles(Path.Combine(ExeFolder, "Backup"), Path.GetFileNameWithoutExtension(Args(1)) & " *")
+                File.Delete(Backup)
+            Next
         End Try
     End Sub
 
@@ -169,21 +177,55 @@ Public Class CommandLineTests
     End Sub
 
     <Fact>
-    Public Sub WrongPasswordStopsAtTheAlertBeforeTheFileIsUsed()
-        ' OpenDatabase ends the process after this alert (End), so the program runs as its own
-        ' mono process; it is stopped after 15 s on the alert. The backup that follows a good
-        ' login (see the /IE test's file) is never made.
-        Dim Company = Path.Combine(DataFolder, "cmdline-pw.twn")
-        File.WriteAllBytes(Company, Global.ObbeVo.My.Resources._Default)
-        Dim Backups = Function() Directory.GetFiles(Path.Combine(ExeFolder, "Backup"), "cmdline-pw *").Length
-        Directory.CreateDirectory(Path.Combine(ExeFolder, "Backup"))
-        Dim P = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(ExeFolder, "ObbeVo.exe") & """ /IE cmdline-pw.twn ADMINISTRADOR WRONG empleados.txt") With {.UseShellExecute = False})
-        Dim Ended = P.WaitForExit(15000)
-        If Not Ended Then P.Kill()
-        P.WaitForExit()
-        File.Delete(Company)
-        Assert.False(Ended)
-        Assert.Equal(0, Backups())
+    Public Sub ImportPeriodMovementsOkSetsThePeriodAndAssignsTheSalaries()
+        ' After its work OK waits for the web page without end under Mono: the program runs as its
+        ' own process, and is killed once the file shows that work (or after 30 s).
+        Dim Got As String = Nothing
+        RunProgram({"/IPM", "cmdline-ok.twn", "ADMINISTRADOR", "~~~~~~", "incidencias.txt"},
+                   "Numero" & vbTab & "Faltas" & vbLf & "10" & vbTab & "1" & vbLf & "11" & vbTab & "0" & vbLf, Nothing,
+                   Sub(P, Company)
+                       XDo("search --sync --onlyvisible --name ""^Importar incidencias"" windowfocus --sync")
+                       ' The focus starts on OK: back to the fortnight choice, its next period, OK.
+                       XDo("key shift+Tab Down Tab Return")
+                       Dim Limit = Now.AddSeconds(30)
+                       Do Until Got = "2|1 2 1500.0,2 2 2500.0" OrElse Now > Limit
+                           Thread.Sleep(500)
+                           Try
+                               Got = Scalar(Company, "SELECT id_periodo_quincenal FROM twnom_configuracion") & "|" & Scalar(Company, "SELECT id_empleado || ' ' || id_periodo || ' ' || cantidad FROM twnom_pyd_empleado")
+                           Catch ' busy while the program writes
+                           End Try
+                       Loop
+                   End Sub)
+        Assert.Equal("2|1 2 1500.0,2 2 2500.0", Got)
     End Sub
+
+    <Fact>
+    Public Sub WrongPasswordShowsTheAlertAndEndsTheProgramBeforeTheFileIsUsed()
+        ' OpenDatabase ends the process after this alert (End): the program runs as its own process.
+        RunProgram({"/IE", "cmdline-pw.twn", "ADMINISTRADOR", "WRONG", "empleados.txt"}, "", Nothing,
+                   Sub(P, Company)
+                       ' The alert's OK button (only a message box has one), clicked.
+                       Dim OkButton = Assert.Single(XDo("search --sync --onlyvisible --name ^OK$"))
+                       Dim Titled = XDo("search --onlyvisible --name ""^ZalleRex N.*mina$""")
+                       XDo("mousemove --window " & OkButton & " 10 10 click 1")
+                       Assert.True(P.WaitForExit(20000), "still running after the alert")
+                       ' Gone with the program: its main window and the alert, both titled with the product name.
+                       Assert.Equal(2, Titled.Except(XDo("search --onlyvisible --name ""^ZalleRex N.*mina$""")).Count())
+                       ' The backup that follows a good login is never made.
+                       Assert.Empty(Directory.GetFiles(Path.Combine(ExeFolder, "Backup"), "cmdline-pw *"))
+                   End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs xdotool on the test's display (killed after 30 s) and returns its output lines.
+    ''' </summary>
+    Private Shared Function XDo(ByVal Args As String) As String()
+        Using X = Process.Start(New ProcessStartInfo("xdotool", Args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim Output = X.StandardOutput.ReadToEndAsync()
+            If Not X.WaitForExit(30000) Then X.Kill()
+            X.WaitForExit()
+            Return Output.Result.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        End Using
+    End Function
 
 End Class
