@@ -72,10 +72,6 @@ Public Class CommandLineTests
         End Try
     End Sub
 
-    Private Shared Function Text(ByVal f As Form) As String
-        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-    End Function
-
     Private Shared Function Scalar(ByVal Company As String, ByVal Sql As String) As String
         Using c As New SQLiteConnection("Data Source=" & Company & ";Version=3;")
             c.Open()
@@ -90,7 +86,7 @@ Public Class CommandLineTests
     Private Shared Function Answerer(ByVal Seen As List(Of String), ByVal Other As Func(Of Form, Boolean)) As Action(Of Form)
         Return Sub(f)
                    If IsMessageBox(f) Then
-                       Seen.Add(String.Join(" ", Text(f).Split(" "c).Take(8)))
+                       Seen.Add(String.Join(" ", MessageText(f).Split(" "c).Take(8)))
                        f.DialogResult = DialogResult.Yes
                    ElseIf TypeOf f Is frmMain Then
                        If Seen.Contains("done") Then f.Close()
@@ -123,7 +119,7 @@ Public Class CommandLineTests
                    "Numero" & vbTab & "Nombre" & vbLf & "10" & vbTab & "Ana" & vbLf & "13" & vbTab & "Nuevo" & vbLf,
                    Sub(f)
                        If IsMessageBox(f) Then
-                           Seen.Add(String.Join(" ", Text(f).Split(" "c).Take(8)))
+                           Seen.Add(String.Join(" ", MessageText(f).Split(" "c).Take(8)))
                            f.DialogResult = DialogResult.Yes
                        ElseIf TypeOf f Is frmMain AndAlso Seen.Distinct().Count = 2 Then
                            f.Close()
@@ -143,7 +139,7 @@ Public Class CommandLineTests
                    "Numero" & vbTab & "Faltas" & vbLf & "10" & vbTab & "1" & vbLf & "11" & vbTab & "0" & vbLf,
                    Sub(f)
                        If IsMessageBox(f) Then
-                           Seen.Add(Text(f))
+                           Seen.Add(MessageText(f))
                            f.Close()
                        ElseIf TypeOf f Is frmMain AndAlso Seen.Count > 0 Then
                            f.Close()
@@ -164,7 +160,7 @@ Public Class CommandLineTests
                    "Numero" & vbTab & "Faltas" & vbLf & "10" & vbTab & "1" & vbLf & "12" & vbTab & "0" & vbLf,
                    Sub(f)
                        If IsMessageBox(f) Then
-                           Seen.Add(String.Join(" ", Text(f).Split(" "c).Take(8)))
+                           Seen.Add(String.Join(" ", MessageText(f).Split(" "c).Take(8)))
                            f.Close()
                        ElseIf TypeOf f Is frmMain AndAlso Seen.Count > 0 Then
                            f.Close()

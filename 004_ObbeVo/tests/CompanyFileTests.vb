@@ -68,7 +68,7 @@ Public Class CompanyFileTests
             Seen.Add("productkey")
             f.Close()
         ElseIf IsMessageBox(f) Then
-            Dim Text = CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
+            Dim Text = MessageText(f)
             Seen.Add(Text)
             f.DialogResult = Reply(Text)
         End If

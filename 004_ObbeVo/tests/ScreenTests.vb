@@ -57,12 +57,7 @@ Public Class ScreenTests
     Private Shared Sub Sql(ByVal File As String, ByVal Text As String, ParamArray Values() As Object)
         Using c As New SQLiteConnection("Data Source=" & File & ";Version=3;")
             c.Open()
-            Using Cmd As New SQLiteCommand(Text, c)
-                For i As Integer = 0 To Values.Length - 1
-                    Cmd.Parameters.AddWithValue("@p" & i, Values(i))
-                Next
-                Cmd.ExecuteNonQuery()
-            End Using
+            Exec(c, Text, Values)
         End Using
     End Sub
 
@@ -70,10 +65,6 @@ Public Class ScreenTests
         Sql(File, "INSERT INTO twnom_empleados (numero, nombre, turno, tipo_calculo, activo) VALUES (@p0, @p1, @p2, @p3, @p4)", Number, Name, Shift, PayType, Active)
     End Sub
 
-    ''' <summary>The text of a Mono MessageBoxForm.</summary>
-    Private Shared Function MessageText(ByVal f As Form) As String
-        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-    End Function
 
     ''' <summary>Opens the left-menu entry Index (0, 1 or 3), leaving a list screen first so it is built anew.</summary>
     Private Shared Function OpenScreen(ByVal Main As frmMain, ByVal Index As Integer) As frmChild

@@ -14,15 +14,6 @@ Public Class TablesAndMovementsTests
 
 #Region " Helpers "
 
-    Private Shared Sub Exec(ByVal c As SQLiteConnection, ByVal Sql As String, ParamArray Values() As Object)
-        Using Cmd As New SQLiteCommand(Sql, c)
-            For i As Integer = 0 To Values.Length - 1
-                Cmd.Parameters.AddWithValue("@p" & i, Values(i))
-            Next
-            Cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     ''' <summary>
     ''' A period row: type (0 month, 1 fortnight, 2 week), start and end dates.
     ''' </summary>
@@ -67,9 +58,6 @@ Public Class TablesAndMovementsTests
                                                      f.Close()
                                                  End If
                                              End Sub)
-                       ' CloseDatabase leaves a disposed connection behind, which the next open trips on
-                       ' (the company-file jobs' issue): start from none.
-                       ClsDatabase.Connection = Nothing
                        Dim Opened = ClsDatabase.OpenDatabase(File)
                        Login.Stop()
                        Assert.True(Opened)
@@ -91,10 +79,6 @@ Public Class TablesAndMovementsTests
             Directory.Delete(Folder, True)
         End Try
     End Sub
-
-    Private Shared Function MessageText(ByVal f As Form) As String
-        Return CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-    End Function
 
     ''' <summary>
     ''' Answers every message box with Yes (logging its text) and hands the first form of type T

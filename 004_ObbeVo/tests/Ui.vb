@@ -39,4 +39,19 @@ Public Module Ui
         Return f.GetType().Name = "MessageBoxForm"
     End Function
 
+    ''' <summary>The text of a Mono MessageBoxForm.</summary>
+    Public Function MessageText(ByVal f As Form) As String
+        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+    End Function
+
+    ''' <summary>Runs Sql on c with Values as the parameters @p0, @p1, ...</summary>
+    Public Sub Exec(ByVal c As System.Data.SQLite.SQLiteConnection, ByVal Sql As String, ParamArray Values() As Object)
+        Using Cmd As New System.Data.SQLite.SQLiteCommand(Sql, c)
+            For i As Integer = 0 To Values.Length - 1
+                Cmd.Parameters.AddWithValue("@p" & i, Values(i))
+            Next
+            Cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
 End Module
