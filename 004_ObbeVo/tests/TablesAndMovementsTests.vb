@@ -24,7 +24,7 @@ Public Class TablesAndMovementsTests
 
     Private Shared Sub AddEmployee(ByVal c As SQLiteConnection, ByVal Id As Integer, ByVal Name As String, ByVal Type As Integer, ByVal Salary As Double, Optional ByVal Entry As Date = #1/1/2020#)
         Exec(c, "INSERT INTO twnom_empleados (id, numero, nombre, tipo_calculo, activo, sueldo_base, dia_ingreso, mes_entrada, ano_ingreso) VALUES (@p0,@p0,@p1,@p2,1,@p3,@p4,@p5,@p6)",
-             Id, Name, Type, Salary, Entry.Day, Entry.Month, Entry.Year)
+             Id, Name, Type, Salary, Entry.ToString("dd"), Entry.ToString("MM"), Entry.Year)
     End Sub
 
     Private Shared Sub AddSalaryRow(ByVal c As SQLiteConnection, ByVal Employee As Integer, ByVal Period As Integer, ByVal Amount As Double)
@@ -354,7 +354,8 @@ Public Class TablesAndMovementsTests
     ''' <summary>
     ''' A period counts only in the active fiscal year (a week may straddle it); the selected period
     ''' follows the employee's pay type; salaries count as assigned only when non-zero, for active
-    ''' employees who had entered by the period's end.
+    ''' employees who had entered by the period's end (entry day and month are two-digit text, so
+    ''' one hired in an earlier month of the period's year is counted).
     ''' </summary>
     <Fact>
     Public Sub PeriodAndSalaryChecks()
@@ -368,7 +369,7 @@ Public Class TablesAndMovementsTests
                      Sub(Main)
                          Got.AddRange({ClsPeriod.ThereAreFortnightPeriods, ClsPeriod.ThereAreWeekPeriods, ClsPeriod.ThereAreMonthPeriods, ClsPeriod.ThereArePeriodsOfSomeKind})
                          Got.AddRange({ClsPeriod.GetCurrentSelectedPeriodIDForEmploye(1), ClsPeriod.GetCurrentSelectedPeriodIDForEmploye(3), ClsPeriod.GetCurrentSelectedPeriodIDForEmploye(4)})
-                         Got.AddRange({ClsPeriod.AllMonthActiveEmployeesHaveAssingnedSalary, ClsPeriod.AllWeekActiveEmployeesHaveAssingnedSalary})
+                         Got.AddRange({ClsPeriod.AllMonthActiveEmployeesHaveAssingnedSalary, ClsPeriod.AllWeekActiveEmployeesHaveAssingnedSalary, ClsPeriod.AllFortnightActiveEmployeesHaveAssingnedSalary})
                          ClsPeriod.AssingSalary(3, 2)
                          Got.AddRange({ClsPeriod.AllWeekActiveEmployeesHaveAssingnedSalary, Scalar("SELECT cantidad FROM twnom_pyd_empleado WHERE id_empleado=3")})
                      End Sub,
@@ -377,10 +378,12 @@ Public Class TablesAndMovementsTests
                          AddEmployee(c, 2, "Beto", 0, 900, #2/1/2025#)
                          AddEmployee(c, 3, "Carla", 2, 700)
                          AddEmployee(c, 4, "Dora", 7, 100)
+                         AddEmployee(c, 5, "Eva", 1, 800, #2/5/2024#)
                          AddSalaryRow(c, 1, 3, 1500)
                          AddSalaryRow(c, 3, 2, 0)
+                         AddSalaryRow(c, 5, 1, 800)
                      End Sub)
-        Assert.Equal(New Object() {False, True, True, True, 3, 2, 0, True, False, True, 700.0}, Got.ToArray())
+        Assert.Equal(New Object() {False, True, True, True, 3, 2, 0, True, False, True, True, 700.0}, Got.ToArray())
     End Sub
 
 #End Region

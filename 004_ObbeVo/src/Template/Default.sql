@@ -26,8 +26,8 @@ CREATE TABLE twnom_empleados (
     tipo_calculo INTEGER NOT NULL DEFAULT 1,
     activo INTEGER NOT NULL DEFAULT 1,
     sueldo_base REAL NOT NULL DEFAULT 0,
-    dia_ingreso INTEGER NOT NULL DEFAULT 1,
-    mes_entrada INTEGER NOT NULL DEFAULT 1,
+    dia_ingreso TEXT NOT NULL DEFAULT '01',
+    mes_entrada TEXT NOT NULL DEFAULT '01',
     ano_ingreso INTEGER NOT NULL DEFAULT 2000,
     fecha_baja TEXT NOT NULL DEFAULT '0000-00-00'
 );
