@@ -35,10 +35,7 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub OpenDatabaseUpgradesAnOlderFileTo52AndOpensIt()
-        Dim Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(Folder)
-        Dim File As String = Path.Combine(Folder, "old.twn")
-        IO.File.WriteAllBytes(File, Global.ObbeVo.My.Resources._Default)
+        Dim File As String = TemplateCopy("old.twn")
         Using c As New SQLiteConnection("Data Source=" & File & ";Version=3;")
             c.Open()
             Call New SQLiteCommand("UPDATE Version SET Version=4.6; DROP TABLE twnom_vacaciones;", c).ExecuteNonQuery()
@@ -68,7 +65,7 @@ Public Class ProgramTests
                    Main.Close()
                End Sub)
         SQLiteConnection.ClearAllPools()
-        Directory.Delete(Folder, True)
+        Directory.Delete(Path.GetDirectoryName(File), True)
 
         ' The login, then only the question whether to open this file at every start: no alert.
         Assert.Equal(New String() {"access", "message"}, Shown.Distinct().ToArray())

@@ -17,20 +17,14 @@ Public Class ScreenTests
     ''' ADMINISTRADOR); Body runs with the file open. Message boxes not answered by Reply are closed.
     ''' </summary>
     Private Sub WithCompany(ByVal Before As Action(Of String), ByVal Body As Action(Of frmMain, String))
-        Dim Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(Folder)
-        Dim File As String = Path.Combine(Folder, "screens.twn")
-        IO.File.WriteAllBytes(File, Global.ObbeVo.My.Resources._Default)
+        Dim File As String = TemplateCopy("screens.twn")
         If Before IsNot Nothing Then Before(File)
         Try
             RunSta(Sub()
                        Dim Main As New frmMain
                        Main.Show()
-                       Dim Answer = Answering(Sub(f)
-                                                  If TypeOf f Is frmAccess Then
-                                                      DirectCast(f, frmAccess).txtName.Text = "ADMINISTRADOR"
-                                                      DirectCast(f, frmAccess).btnOK.PerformClick()
-                                                  ElseIf Reply IsNot Nothing Then
+                       Dim Answer = LoggingIn(Sub(f)
+                                                  If Reply IsNot Nothing Then
                                                       Reply(f)
                                                   ElseIf IsMessageBox(f) Then
                                                       Shown.Add(MessageText(f))
@@ -50,7 +44,7 @@ Public Class ScreenTests
                    End Sub)
         Finally
             SQLiteConnection.ClearAllPools()
-            Directory.Delete(Folder, True)
+            Directory.Delete(Path.GetDirectoryName(File), True)
         End Try
     End Sub
 

@@ -38,10 +38,7 @@ Public Class TablesAndMovementsTests
     ''' the file.
     ''' </summary>
     Private Shared Sub WithOpenFile(ByVal Fill As Action(Of SQLiteConnection), ByVal Body As Action(Of frmMain), Optional ByVal Employees As Action(Of SQLiteConnection) = Nothing)
-        Dim Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(Folder)
-        Dim File As String = Path.Combine(Folder, "company.twn")
-        IO.File.WriteAllBytes(File, Global.ObbeVo.My.Resources._Default)
+        Dim File As String = TemplateCopy("company.twn")
         Using c As New SQLiteConnection("Data Source=" & File & ";Version=3;")
             c.Open()
             Fill(c)
@@ -50,13 +47,8 @@ Public Class TablesAndMovementsTests
             RunSta(Sub()
                        Dim Main As New frmMain
                        Main.Show()
-                       Dim Login = Answering(Sub(f)
-                                                 If TypeOf f Is frmAccess Then
-                                                     DirectCast(f, frmAccess).txtName.Text = "ADMINISTRADOR"
-                                                     DirectCast(f, frmAccess).btnOK.PerformClick()
-                                                 ElseIf IsMessageBox(f) Then
-                                                     f.Close()
-                                                 End If
+                       Dim Login = LoggingIn(Sub(f)
+                                                 If IsMessageBox(f) Then f.Close()
                                              End Sub)
                        Dim Opened = ClsDatabase.OpenDatabase(File)
                        Login.Stop()
@@ -76,7 +68,7 @@ Public Class TablesAndMovementsTests
                    End Sub)
         Finally
             SQLiteConnection.ClearAllPools()
-            Directory.Delete(Folder, True)
+            Directory.Delete(Path.GetDirectoryName(File), True)
         End Try
     End Sub
 

@@ -1,4 +1,6 @@
+Imports System.IO
 Imports System.Threading
+Imports ObbeVo
 
 ''' <summary>
 ''' Runs WinForms code of the program on its own STA thread, and answers the dialogs that the
@@ -33,6 +35,33 @@ Public Module Ui
                                End Sub
         Timer.Start()
         Return Timer
+    End Function
+
+    ''' <summary>
+    ''' Answers the access form as ADMINISTRADOR (empty password) and hands every other open form
+    ''' to Other; stop it when done.
+    ''' </summary>
+    Public Function LoggingIn(ByVal Other As Action(Of Form)) As System.Windows.Forms.Timer
+        Return Answering(Sub(f)
+                             If TypeOf f Is frmAccess Then
+                                 DirectCast(f, frmAccess).txtName.Text = "ADMINISTRADOR"
+                                 DirectCast(f, frmAccess).btnOK.PerformClick()
+                             Else
+                                 Other(f)
+                             End If
+                         End Sub)
+    End Function
+
+    ''' <summary>
+    ''' A company file called Name made from the template, alone in a new temporary folder (delete
+    ''' the folder when done).
+    ''' </summary>
+    Public Function TemplateCopy(ByVal Name As String) As String
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(Folder)
+        Dim File As String = Path.Combine(Folder, Name)
+        IO.File.WriteAllBytes(File, Global.ObbeVo.My.Resources._Default)
+        Return File
     End Function
 
     Public Function IsMessageBox(ByVal f As Form) As Boolean
