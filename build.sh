@@ -17,7 +17,9 @@ export MONO_IOMAP=all
 dotnet build Payroll.slnx
 log=$(mktemp)
 status=0
-xvfb-run -a dotnet test Payroll.slnx --no-build 2>&1 | tee "$log" || status=$?
+# -noreset: the display would otherwise restart whenever its last client leaves and refuse
+# anything that connects meanwhile (the tests start and end programs one after another).
+xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" dotnet test Payroll.slnx --no-build 2>&1 | tee "$log" || status=$?
 # One plain closing line for all test projects.
 passed=$(grep -o 'Passed: *[0-9]*' "$log" | awk '{s+=$2} END {print s+0}')
 failed=$(grep -o 'Failed: *[0-9]*' "$log" | awk '{s+=$2} END {print s+0}')
