@@ -67,10 +67,6 @@ Public Class ScreenTests
         Return Main.LastChild
     End Function
 
-    Private Shared Function Button(ByVal Child As frmChild, ByVal Text As String) As ToolStripItem
-        Return Child.tlsRightButtons.Items.Cast(Of ToolStripItem).Single(Function(b) b.Text.Trim = Text)
-    End Function
-
     Private Shared Function Rows(ByVal Child As frmChildWithListView) As String()
         Return Child.lvwMain.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
     End Function

@@ -102,10 +102,6 @@ Public Class TablesAndMovementsTests
         List.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = Tag).Selected = True
     End Sub
 
-    Private Shared Function Button(ByVal Child As frmChild, ByVal Text As String) As ToolStripButton
-        Return Child.tlsRightButtons.Items.OfType(Of ToolStripButton).First(Function(b) b.Text.Replace("&", "").Trim() = Text)
-    End Function
-
     Private Shared Function Scalar(ByVal Sql As String) As Object
         Return ClsDatabase.ExecuteScalar(Sql, Nothing)
     End Function

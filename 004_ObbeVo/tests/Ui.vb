@@ -64,6 +64,11 @@ Public Module Ui
         Return File
     End Function
 
+    ''' <summary>The one button of Child's right tool bar whose text, without access-key marks, is Text's.</summary>
+    Public Function Button(ByVal Child As frmChild, ByVal Text As String) As ToolStripItem
+        Return Child.tlsRightButtons.Items.Cast(Of ToolStripItem).Single(Function(b) b.Text.Replace("&", "").Trim() = Text.Replace("&", ""))
+    End Function
+
     Public Function IsMessageBox(ByVal f As Form) As Boolean
         Return f.GetType().Name = "MessageBoxForm"
     End Function
