@@ -10,6 +10,7 @@ using System.Drawing;
 using System.IO;
 using System.Net;
 using System.Runtime.CompilerServices;
+using System.Runtime.InteropServices;
 using System.Windows.Forms;
 
     [DesignerGenerated]
@@ -160,9 +161,10 @@ using System.Windows.Forms;
 
         private long GetRemoteVersion()
         {
+            string tempFileName = null;
             try
             {
-                string tempFileName = Path.GetTempFileName();
+                tempFileName = Path.GetTempFileName();
                 this.Client.DownloadFile(this.LatestVersionURL, tempFileName);
                 this.InfoURL = MyProject.Computer.FileSystem.ReadAllText(tempFileName).Split(new char[] { '\r' })[1];
                 this.DownloadURL = MyProject.Computer.FileSystem.ReadAllText(tempFileName).Split(new char[] { '\r' })[2];
@@ -173,6 +175,13 @@ using System.Windows.Forms;
                 ProjectData.SetProjectError(exception1);
                 ProjectData.ClearProjectError();
                 return long.MinValue;
+            }
+            finally
+            {
+                if (tempFileName != null)
+                {
+                    File.Delete(tempFileName);
+                }
             }
         }
 
@@ -254,17 +263,99 @@ using System.Windows.Forms;
             else if (e.Url.ToString().ToLower().Contains("[download]"))
             {
                 e.Cancel = true;
-                this.DownloadAndExecute();
+                if (!this.DownloadAndExecute())
+                {
+                    this.Alert("No se pudo iniciar la descarga de la actualización.");
+                }
             }
         }
 
         private void Client_DownloadFileCompleted(object sender, AsyncCompletedEventArgs e)
         {
+            if ((e.Error != null) || e.Cancelled)
+            {
+                this.Alert("La descarga de la actualización no se completó; el asistente de instalación no se ejecutará.");
+                this.Close();
+                return;
+            }
+            bool signed = false;
+            try
+            {
+                signed = IsTrustedSignedFile(this.DownloadedPath);
+            }
+            catch (Exception exception1)
+            {
+                ProjectData.SetProjectError(exception1);
+                ProjectData.ClearProjectError();
+            }
+            if (!signed)
+            {
+                this.Alert("La actualización descargada no tiene una firma digital válida; el asistente de instalación no se ejecutará.");
+                this.Close();
+                return;
+            }
             string destinationFileName = this.DownloadedPath + ".exe";
             MyProject.Computer.FileSystem.RenameFile(this.DownloadedPath, Path.GetFileName(destinationFileName));
             MessageBox.Show("La descarga de la actualización ha terminado. El asistente de instalación se ejecutará ahora; asegúrese de que no existan programas " + this.AppName + " abiertos en ésta o en otras computadoras dentro de la red.", "Descarga completa.", MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
             Process.Start(destinationFileName);
             this.Close();
+        }
+
+        // Authenticode check by Windows (WinVerifyTrust, WINTRUST_ACTION_GENERIC_VERIFY_V2, no UI):
+        // true only for a file that is signed, unaltered since, and whose signer is trusted. Where
+        // wintrust.dll is missing (Mono) the call throws and the caller takes the file as unsigned.
+        private static bool IsTrustedSignedFile(string path)
+        {
+            WINTRUST_FILE_INFO file = new WINTRUST_FILE_INFO();
+            file.cbStruct = Marshal.SizeOf(typeof(WINTRUST_FILE_INFO));
+            file.pcwszFilePath = path;
+            IntPtr pFile = Marshal.AllocHGlobal(file.cbStruct);
+            Marshal.StructureToPtr(file, pFile, false);
+            try
+            {
+                WINTRUST_DATA data = new WINTRUST_DATA();
+                data.cbStruct = Marshal.SizeOf(typeof(WINTRUST_DATA));
+                data.dwUIChoice = 2;
+                data.dwUnionChoice = 1;
+                data.pFile = pFile;
+                Guid action = new Guid("00AAC56B-CD44-11d0-8CC2-00C04FC295EE");
+                return WinVerifyTrust(IntPtr.Zero, ref action, ref data) == 0;
+            }
+            finally
+            {
+                Marshal.DestroyStructure(pFile, typeof(WINTRUST_FILE_INFO));
+                Marshal.FreeHGlobal(pFile);
+            }
+        }
+
+        [DllImport("wintrust.dll", CharSet = CharSet.Unicode)]
+        private static extern int WinVerifyTrust(IntPtr hwnd, ref Guid pgActionID, ref WINTRUST_DATA pWVTData);
+
+        [StructLayout(LayoutKind.Sequential, CharSet = CharSet.Unicode)]
+        private struct WINTRUST_FILE_INFO
+        {
+            public int cbStruct;
+            public string pcwszFilePath;
+            public IntPtr hFile;
+            public IntPtr pgKnownSubject;
+        }
+
+        [StructLayout(LayoutKind.Sequential)]
+        private struct WINTRUST_DATA
+        {
+            public int cbStruct;
+            public IntPtr pPolicyCallbackData;
+            public IntPtr pSIPClientData;
+            public int dwUIChoice;
+            public int fdwRevocationChecks;
+            public int dwUnionChoice;
+            public IntPtr pFile;
+            public int dwStateAction;
+            public IntPtr hWVTStateData;
+            public IntPtr pwszURLReference;
+            public int dwProvFlags;
+            public int dwUIContext;
+            public IntPtr pSignatureSettings;
         }
 
         private void Client_DownloadProgressChanged(object sender, DownloadProgressChangedEventArgs e)
@@ -287,8 +378,8 @@ using System.Windows.Forms;
         [DebuggerHidden]
         public bool PreFilterMessage(ref Message m)
         {
-            Keys keys = (Keys) (((int) m.WParam) & 0xffff);
-            if ((((keys == Keys.BrowserBack) || (keys == Keys.BrowserFavorites)) || ((keys == Keys.BrowserForward) || (keys == Keys.BrowserHome))) || (((keys == Keys.BrowserRefresh) || (keys == Keys.BrowserStop)) || (keys == Keys.BrowserSearch)))
+            Keys keys = (Keys) (((long) m.WParam) & 0xffff);
+            if (((m.Msg == 0x100) || (m.Msg == 0x101)) && ((((keys == Keys.BrowserBack) || (keys == Keys.BrowserFavorites)) || ((keys == Keys.BrowserForward) || (keys == Keys.BrowserHome))) || (((keys == Keys.BrowserRefresh) || (keys == Keys.BrowserStop)) || (keys == Keys.BrowserSearch))))
             {
                 return true;
             }

@@ -118,4 +118,47 @@ public class ChupdaterTests
             File.Delete(page);
         }
     }
+
+    // A download that failed, or that finished without a trusted signature, is not renamed to .exe
+    // nor run: the user is told why and the form closes. Message boxes are answered by a timer.
+    [Theory]
+    [InlineData(true, "no se completó")]
+    [InlineData(false, "firma digital")]
+    public void AFailedOrUnsignedDownloadIsNotRun(bool failed, string alert)
+    {
+        MethodInfo completed = typeof(frmMain).GetMethod("Client_DownloadFileCompleted", BindingFlags.NonPublic | BindingFlags.Instance);
+        string downloaded = Path.GetTempFileName();
+        File.WriteAllText(downloaded, "not an installer");
+        var shown = new StringBuilder();
+        var answer = new System.Windows.Forms.Timer { Interval = 100 };
+        answer.Tick += (s, a) =>
+        {
+            foreach (Form f in Application.OpenForms)
+                if (f.GetType().Name == "MessageBoxForm")
+                {
+                    shown.Append(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(f)).Append('|');
+                    f.Close();
+                    return;
+                }
+        };
+        var form = new frmMain();
+        try
+        {
+            typeof(frmMain).GetField("DownloadedPath", BindingFlags.NonPublic | BindingFlags.Instance).SetValue(form, downloaded);
+            answer.Start();
+            var e = new System.ComponentModel.AsyncCompletedEventArgs(failed ? new WebException("refused") : null, false, null);
+            completed.Invoke(form, new object[] { null, e });
+            Assert.False(File.Exists(downloaded + ".exe"), "the download was renamed to .exe");
+            Assert.Contains(alert, shown.ToString());
+            Assert.DoesNotContain("se ejecutará ahora", shown.ToString());
+            Assert.True(form.IsDisposed);
+        }
+        finally
+        {
+            answer.Dispose();
+            form.Dispose();
+            File.Delete(downloaded);
+            File.Delete(downloaded + ".exe");
+        }
+    }
 }
