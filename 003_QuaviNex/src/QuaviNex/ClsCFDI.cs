@@ -279,6 +279,7 @@ namespace QuaviNex
             // The bitmap goes through a temporary PNG file because GetImageTag takes a file path.
             // The file is deleted once the tag string is built.
             qrCode.Save(tempFile, System.Drawing.Imaging.ImageFormat.Png);
+            qrCode.Dispose();
             tagString = ClsEmbebedImage.GetImageTag(tempFile);
             File.Delete(tempFile);
             return tagString;
@@ -430,11 +431,11 @@ namespace QuaviNex
             switch (value)
             {
                 case c_MetodoPago.PIP:
-                    return "Pago en una sola exhibición";
-                case c_MetodoPago.PPD:
                     return "Pago inicial y parcialidades";
-                case c_MetodoPago.PUE:
+                case c_MetodoPago.PPD:
                     return "Pago en parcialidades o diferido";
+                case c_MetodoPago.PUE:
+                    return "Pago en una sola exhibición";
                 default:
                     return string.Empty;
             }
@@ -605,10 +606,11 @@ namespace QuaviNex
         }
 
         /// <summary>
-        /// Moves the HTML produced by SaveHTML, so SaveHTML must have run first. File.Move throws
-        /// if the source is missing or the destination already exists, even after the overwrite
-        /// prompt. The error is shown as an alert and false is returned. The acuse argument is not
-        /// read.
+        /// Moves the HTML produced by SaveHTML, so SaveHTML must have run first. An existing
+        /// destination that is not the page itself is deleted first, as the user confirmed the
+        /// overwrite prompt, but only when the page exists. File.Move throws if the source is
+        /// missing; the error is shown as an alert and false is returned. The acuse argument is
+        /// not read.
         /// </summary>
         public bool BackupHTML(string acuse)
         {
@@ -625,6 +627,7 @@ namespace QuaviNex
                 saveFileDialog.OverwritePrompt = true;
                 if (saveFileDialog.ShowDialog() == DialogResult.OK)
                 {
+                    if (File.Exists(path) && File.Exists(saveFileDialog.FileName) && !string.Equals(System.IO.Path.GetFullPath(path), System.IO.Path.GetFullPath(saveFileDialog.FileName), StringComparison.OrdinalIgnoreCase)) File.Delete(saveFileDialog.FileName);
                     File.Move(path, saveFileDialog.FileName);
                     return true;
                 }
