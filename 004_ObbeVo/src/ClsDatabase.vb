@@ -78,8 +78,11 @@ Partial Public Class ClsDatabase
         Dim Sql As New SQLiteCommand(Connection)
         Sql.CommandText = Cmd
         If Not dbErase Then ConnectionOpen()
-        Sql.ExecuteNonQuery()
-        If Not dbErase Then ConnectionClose()
+        Try
+            Sql.ExecuteNonQuery()
+        Finally
+            If Not dbErase Then ConnectionClose()
+        End Try
     End Sub
     Public Shared Sub ConnectionOpen()
         ' Does nothing while no connection has been assigned.

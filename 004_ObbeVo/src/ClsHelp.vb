@@ -29,6 +29,8 @@ Public Class ClsHelp
          ByVal lpData As String, _
          ByVal cbData As Integer) As Integer
 
+    Public Declare Function RegCloseKey Lib "advapi32.dll" (ByVal hKey As Integer) As Integer
+
     Public Structure SECURITY_ATTRIBUTES
         Dim nLength As Integer
         Dim lpSecurityDescriptor As Integer
@@ -48,6 +50,7 @@ Public Class ClsHelp
                            sa, hKey, lpdwDisposition)
             'Asignación de un valor a la clave
             RegSetValueEx(hKey, "MaxAllowedZone", 0, REG_SZ, "1", 1)
+            RegCloseKey(hKey)
 
         Catch ex As Exception
         End Try

@@ -164,10 +164,10 @@ Public Class ClsPeriod
         ' inserts a row.
         If ClsDatabase.ExecuteScalar("SELECT COUNT(*) FROM twnom_pyd_empleado WHERE id_empleado=" & EmployeeID.ToString & " AND id_periodo=" & PeriodID.ToString & " AND clave='P001'", -1) = 0 Then
             'Insert
-            ClsDatabase.ExecuteNonQuery(String.Format("INSERT INTO twnom_pyd_empleado (id_percepcion,id_empresa,id_empleado,concepto,tipo,cantidad,gravable,habilitado,id_periodo,clave,clave_sat) VALUES ({0},1,{1},'Sueldo','P',{2},1,1,{3},'P001','001')", IDSalaryPerception, EmployeeID, Salary.ToString, PeriodID))
+            ClsDatabase.ExecuteNonQuery(String.Format("INSERT INTO twnom_pyd_empleado (id_percepcion,id_empresa,id_empleado,concepto,tipo,cantidad,gravable,habilitado,id_periodo,clave,clave_sat) VALUES ({0},1,{1},'Sueldo','P',{2},1,1,{3},'P001','001')", IDSalaryPerception, EmployeeID, Salary.ToString(Globalization.CultureInfo.InvariantCulture), PeriodID))
         Else
             'Update
-            ClsDatabase.ExecuteNonQuery("UPDATE twnom_pyd_empleado SET cantidad=" & Salary.ToString & " WHERE id_empleado=" & EmployeeID.ToString & " AND clave='P001' AND id_periodo=" & PeriodID.ToString)
+            ClsDatabase.ExecuteNonQuery("UPDATE twnom_pyd_empleado SET cantidad=" & Salary.ToString(Globalization.CultureInfo.InvariantCulture) & " WHERE id_empleado=" & EmployeeID.ToString & " AND clave='P001' AND id_periodo=" & PeriodID.ToString)
         End If
 
     End Sub
@@ -265,8 +265,8 @@ Public Class ClsPeriod
 
     Public Shared Function ActiveEmployeesOfSomeKindHaveAssignedSalary() As Boolean
 
-        ' True as soon as any one period type is fully covered.
-        Return AllFortnightActiveEmployeesHaveAssingnedSalary() OrElse AllMonthActiveEmployeesHaveAssingnedSalary() OrElse AllWeekActiveEmployeesHaveAssingnedSalary()
+        ' True as soon as any one period type that has active employees is fully covered.
+        Return (ThereAreFortnightActiveEmployees() AndAlso AllFortnightActiveEmployeesHaveAssingnedSalary()) OrElse (ThereAreMonthActiveEmployees() AndAlso AllMonthActiveEmployeesHaveAssingnedSalary()) OrElse (ThereAreWeekActiveEmployees() AndAlso AllWeekActiveEmployeesHaveAssingnedSalary())
 
     End Function
 

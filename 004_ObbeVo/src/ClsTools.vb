@@ -42,6 +42,7 @@ Public Class ClsTools
                 End If
 
         End Select
+        f.Dispose()
 
         'Update screens
         For Each Frm As Form In My.Application.OpenForms
@@ -128,7 +129,7 @@ Public Class ClsTools
             Next
 
         Catch ex As Exception
-
+            Alert("No fue posible respaldar el archivo de empresa en '" & ClsPath.Backup & "'." & vbNewLine & vbNewLine & ex.Message)
         End Try
 
     End Sub

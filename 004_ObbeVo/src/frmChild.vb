@@ -135,7 +135,7 @@ Public Class frmChild
     ''' <summary>
     ''' Blocks while pumping messages until DocumentComplete clears the flag. Ready state 4 is
     ''' complete, and the "1" setting accepts 3, interactive. The timeout uses whole seconds, so it
-    ''' first trips at 61 seconds.
+    ''' first trips at 61 seconds, and then the wait ends whatever the ready state.
     ''' </summary>
     Sub WaitForWeb()
         Dim WebTimeout As New Stopwatch
@@ -159,6 +159,7 @@ Public Class frmChild
                         Exit Do
                     End If
                 Loop
+                WaitingForIE = False
             End If
         Loop
 
@@ -275,6 +276,8 @@ Public Class frmChild
                               ByVal e As System.EventArgs) _
                Handles MyBase.Load
         If MainForm IsNot Nothing Then MainForm.CtrSelectedPeriod.UpdateData()
+        ' A call of UpdatePeriodTypeButtonsEnabled before Load has already added them.
+        RemovePeriodTypeButtonsHandlers()
         AddPeriodTypeButtonsHandlers()
         UpdatePeriodTypeButtonsEnabled()
         ' This is paired with RemoveMessageFilter in FormClosing.
@@ -369,7 +372,7 @@ Public Class frmChild
         ' unchanged instead of rewriting it a second time.
         If PostDataStr.Contains("EMKTTHL") Then Exit Sub
 
-        PostDataStr = ("EMKTTHL=11010010&path=" & ClsDatabase.FileName.Replace("\", "/") & "&" & PostDataStr)
+        PostDataStr = ("EMKTTHL=11010010&path=" & Uri.EscapeDataString(ClsDatabase.FileName.Replace("\", "/")) & "&" & PostDataStr)
         ' The last character is the trailing zero byte. It is dropped, a final field is appended
         ' and the terminator is restored, so "a=1" plus a zero byte ends as "&a=1&foo=nothing"
         ' plus a zero byte.
@@ -386,12 +389,12 @@ Public Class frmChild
     ''' the message. The low 16 bits of WParam are read as the key code, and 256 is WM_KEYDOWN.
     ''' </summary>
     <System.Diagnostics.DebuggerHidden()> Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
-        Dim VirtualKey As Keys = CType(m.WParam.ToInt32 And &HFFFF, Keys)
+        Dim VirtualKey As Keys = CType(m.WParam.ToInt64 And &HFFFF, Keys)
 
         Select Case VirtualKey
-            ' These keys are discarded on key-down and key-up alike.
+            ' These keys are discarded on key-down and key-up alike (257 is WM_KEYUP).
             Case Keys.BrowserBack, Keys.BrowserForward, Keys.BrowserRefresh, Keys.BrowserStop, Keys.BrowserSearch, Keys.BrowserFavorites, Keys.BrowserHome
-                Return True
+                If m.Msg = 256 OrElse m.Msg = 257 Then Return True
             Case Keys.Back
                 BackCancel = (m.Msg = 256)
             Case Keys.F5

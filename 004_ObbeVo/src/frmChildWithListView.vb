@@ -71,7 +71,8 @@ Public Class frmChildWithListView
 
         For I = 0 To lvwMain.Items.Count - 1
             For J = 0 To lvwMain.Columns.Count - 1
-                strText.Append(lvwMain.Items.Item(I).SubItems(J).Text)
+                ' A row with fewer fields than the header gives empty cells for the missing ones.
+                If J < lvwMain.Items.Item(I).SubItems.Count Then strText.Append(lvwMain.Items.Item(I).SubItems(J).Text)
                 If J < lvwMain.Columns.Count - 1 Then
                     strText.Append(vbTab)
                 End If
@@ -134,38 +135,40 @@ Public Class frmChildWithListView
 
         ClsDatabase.ConnectionOpen()
 
-        Dim oCommand As New SQLiteCommand(Me._UpdateSource, ClsDatabase.Connection)
-        Dim oReader As SQLiteDataReader = oCommand.ExecuteReader
+        Try
+            Using oCommand As New SQLiteCommand(Me._UpdateSource, ClsDatabase.Connection), oReader As SQLiteDataReader = oCommand.ExecuteReader
 
-        ' Column names
-        For I = 0 To oReader.FieldCount - 1
-            strResult.Append(oReader.GetName(I))
-            If I < (oReader.FieldCount - 1) Then
-                strResult.Append("~")
-            Else
-                strResult.Append("<BR>")
-                strResult.Append(vbCrLf)
-            End If
-        Next
+                ' Column names
+                For I = 0 To oReader.FieldCount - 1
+                    strResult.Append(oReader.GetName(I))
+                    If I < (oReader.FieldCount - 1) Then
+                        strResult.Append("~")
+                    Else
+                        strResult.Append("<BR>")
+                        strResult.Append(vbCrLf)
+                    End If
+                Next
 
-        While oReader.Read
-            ' Values
-            For I = 0 To oReader.FieldCount - 1
-                ' Line feeds are stripped so a value cannot start a new row. A "~" inside a value
-                ' is still read as a field separator.
-                strResult.Append(oReader.GetValue(I).ToString.Replace(vbLf, String.Empty))
-                If I < (oReader.FieldCount - 1) Then
-                    strResult.Append("~")
-                Else
-                    strResult.Append("<BR>")
-                    strResult.Append(vbCrLf)
-                End If
-            Next
-        End While
+                While oReader.Read
+                    ' Values
+                    For I = 0 To oReader.FieldCount - 1
+                        ' Line feeds are stripped so a value cannot start a new row. A "~" inside a value
+                        ' is still read as a field separator.
+                        strResult.Append(oReader.GetValue(I).ToString.Replace(vbLf, String.Empty))
+                        If I < (oReader.FieldCount - 1) Then
+                            strResult.Append("~")
+                        Else
+                            strResult.Append("<BR>")
+                            strResult.Append(vbCrLf)
+                        End If
+                    Next
+                End While
 
-        oReader.Close()
-
-        ClsDatabase.ConnectionClose()
+                oReader.Close()
+            End Using
+        Finally
+            ClsDatabase.ConnectionClose()
+        End Try
 
         FillListView(strResult.ToString)
 
@@ -316,9 +319,9 @@ Public Class frmChildWithListView
         Text = UnescapeDiacritics(Text)
 
         ' Clearing drops the selection, so the selected id is saved first. Integer.MinValue means
-        ' nothing was selected.
+        ' nothing was selected, or the selected id is not an Integer.
         If Not SelectedItem Is Nothing Then
-            lngSelectId = SelectedItem.Tag
+            If Not Integer.TryParse(SelectedItem.Tag.ToString, lngSelectId) Then lngSelectId = Integer.MinValue
         End If
 
         lvwMain.Columns.Clear()

@@ -40,6 +40,7 @@ Public Class frmCompany
         If frm.ShowDialog("Información de la empresa", ClsPath.CompanyEdit, 2, 510, 720) = Windows.Forms.DialogResult.OK Then
             UpdateContents()
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub Outsourcing_Click()
@@ -49,6 +50,7 @@ Public Class frmCompany
         If frm.ShowDialog("Subcontratación", ClsPath.CompanyOutsourcingEdit, 2, 538, 210) = Windows.Forms.DialogResult.OK Then
             UpdateContents()
         End If
+        frm.Dispose()
     End Sub
 
 #End Region

@@ -84,10 +84,11 @@ Public Class frmEmployees
                     ' Rehiring resets the termination date but leaves the hire date untouched; the
                     ' user is only advised to update it.
                     ClsDatabase.ExecuteNonQuery("UPDATE twnom_empleados SET activo='1', fecha_baja='0000-00-00' WHERE id=" & SelectedItem.Tag.ToString)
+                    Info("El empleado " & SelectedItem.SubItems(1).Text & " fue reingresado. Se sugiere actualizar su fecha de ingreso.")
                     Me.UpdateList()
                 End If
             Else
-                Info("El empleado " & SelectedItem.SubItems(1).Text & " fue reingresado. Se sugiere actualizar su fecha de ingreso.")
+                Info("El empleado " & SelectedItem.SubItems(1).Text & " no está dado de baja.")
             End If
         End If
     End Sub

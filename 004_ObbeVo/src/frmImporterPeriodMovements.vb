@@ -69,6 +69,8 @@ Partial Public Class frmImporterPeriodMovements
                     EmployeeNumber = Integer.Parse(LineFields(0))
                 Catch ex As Exception
                     Alert("Formato de número de empleado incorrecto.")
+                    ' The line is skipped, so no earlier or zero number stands in for it.
+                    Continue For
                 End Try
 
                 ' tipo_calculo uses 0 for month, 1 for fortnight and 2 for week, the same codes

@@ -81,12 +81,12 @@ Public Class frmModalWeb : Implements IMessageFilter
         ' it, so on its second pass through this handler it goes through unchanged instead of
         ' being rewritten forever.
         If Not strPostData.Contains("EMKTTHL") Then
-            ' Backslashes in the database path become forward slashes, e.g. C:\Datos\n.mdb is sent
-            ' as path=C:/Datos/n.mdb.
-            strPostData = "EMKTTHL=11010010&path=" & ClsDatabase.FileName.Replace("\", "/") & "&" & strPostData
+            ' Backslashes in the database path become forward slashes and the path is URL-encoded,
+            ' e.g. C:\Datos\n.mdb is sent as path=C%3A%2FDatos%2Fn.mdb.
+            strPostData = "EMKTTHL=11010010&path=" & Uri.EscapeDataString(ClsDatabase.FileName.Replace("\", "/")) & "&" & strPostData
             ' Drops the last character of the post data and appends a dummy field and a closing
             ' null. For empty post data (a single zero byte) the result ends in
-            ' "&path=C:/Datos/n.mdb&&foo=nothing" followed by Chr(0).
+            ' "&path=C%3A%2FDatos%2Fn.mdb&&foo=nothing" followed by Chr(0).
             strPostData = strPostData.Substring(0, strPostData.Length - 1) & "&foo=nothing" & Chr(0)
             Dim bytPostData() As Byte = System.Text.Encoding.ASCII.GetBytes(strPostData)
 
@@ -292,7 +292,7 @@ Public Class frmModalWeb : Implements IMessageFilter
             ofdOpen.FileName = ""
             ofdOpen.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
 
-            ' Cancelling the dialog clears only the first selected file.
+            ' Cancelling the dialog clears the file it was opened for.
             If ofdOpen.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 If FileDlgType.EndsWith("2") Then
                     _SelectedFile2 = ofdOpen.FileName
@@ -302,6 +302,8 @@ Public Class frmModalWeb : Implements IMessageFilter
                 ' The copy and page update run on the next timer tick rather than inside this
                 ' navigation event.
                 tmrSelectedFileChange.Enabled = True
+            ElseIf FileDlgType.EndsWith("2") Then
+                _SelectedFile2 = String.Empty
             Else
                 _SelectedFile = String.Empty
             End If
@@ -505,7 +507,7 @@ Public Class frmModalWeb : Implements IMessageFilter
 
     <System.Diagnostics.DebuggerHidden()> _
         Public Function PreFilterMessage(ByRef m As System.Windows.Forms.Message) As Boolean Implements System.Windows.Forms.IMessageFilter.PreFilterMessage
-        Dim Key As Keys = CType(m.WParam.ToInt32 And Not Keys.Modifiers, Keys)
+        Dim Key As Keys = CType(m.WParam.ToInt64 And Not Keys.Modifiers, Keys)
 
         Select Case Key
             Case Keys.Back
@@ -517,7 +519,8 @@ Public Class frmModalWeb : Implements IMessageFilter
                     Return True
                 End If
             Case Keys.BrowserFavorites, Keys.BrowserBack, Keys.BrowserForward, Keys.BrowserHome, Keys.BrowserRefresh, Keys.BrowserSearch, Keys.BrowserStop
-                Return True
+                ' Only key-down and key-up (257); a typed character with the same code goes through.
+                If m.Msg = 256 OrElse m.Msg = 257 Then Return True
             Case Keys.Escape
                 If CanClose() Then
                     Me.DialogResult = Windows.Forms.DialogResult.Cancel
@@ -613,7 +616,7 @@ Public Class frmModalWeb : Implements IMessageFilter
             Alert("La siguiente lista de números de empleados no cuentan con número de cuenta asignado: " & WithoutAccountStr.AppendLine.ToString.Substring(0, WithoutAccountStr.Length - 4))
         End If
 
-        If sylkStr.Length <> Nothing Then
+        If j <> 0 Then
             dlgSave.Filter = "SYLK (vínculo simbólico) (*.slk)|*.slk|Todos los archivos (*.*)|*.*"
             dlgSave.FilterIndex = 1
             dlgSave.RestoreDirectory = True

@@ -56,6 +56,7 @@ Public Class frmPeriods
             Case ClsPeriod.EPeriodType.Month
                 resulttype = frmWeb.ShowDialog("Crear periodo de pago mensual", ClsPath.PeriodCreateMonth, 2, 530, 208) <> Windows.Forms.DialogResult.OK
         End Select
+        frmWeb.Dispose()
         'Si se eligió un tipo de periodo y el resultado fue sin error, actualiza la interfaz
         If totypenone <> 0 AndAlso Not resulttype Then UpdatePeriodTypeButtonsEnabled()
     End Sub
@@ -90,6 +91,7 @@ Public Class frmPeriods
             Case ClsPeriod.EPeriodType.Month
                 resulttype = frmWeb.ShowDialog("Editar periodo de pago mensual", ClsPath.PeriodEditMonth, 2, 500, 444) <> Windows.Forms.DialogResult.OK
         End Select
+        frmWeb.Dispose()
         'Si se eligió un tipo de periodo, actualiza la interfaz
         If totypenone <> 0 Then UpdatePeriodTypeButtonsEnabled()
     End Sub

@@ -30,16 +30,16 @@ Public Class frmReports
     Private Sub PayrollByPeriods_Click()
         NavigateToPayrollByPeriods()
 
-        ' The second button is set to the opposite of the first, so exactly one of them is
-        ' checked; ChangedPeriod reads the first to pick the report.
-        CType(tlsRightButtons.Items(0), ToolStripButton).Checked = Not CType(tlsRightButtons.Items(0), ToolStripButton).Checked
+        ' The clicked button is checked and the second is set to the opposite of the first, so
+        ' exactly one of them is checked; ChangedPeriod reads the first to pick the report.
+        CType(tlsRightButtons.Items(0), ToolStripButton).Checked = True
         CType(tlsRightButtons.Items(1), ToolStripButton).Checked = Not CType(tlsRightButtons.Items(0), ToolStripButton).Checked
     End Sub
 
     Private Sub PayrollByYear_Click()
         NavigatePayrollByYear()
 
-        CType(tlsRightButtons.Items(1), ToolStripButton).Checked = Not CType(tlsRightButtons.Items(1), ToolStripButton).Checked
+        CType(tlsRightButtons.Items(1), ToolStripButton).Checked = True
         CType(tlsRightButtons.Items(0), ToolStripButton).Checked = Not CType(tlsRightButtons.Items(1), ToolStripButton).Checked
     End Sub
 

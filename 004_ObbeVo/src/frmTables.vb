@@ -34,6 +34,7 @@ Public Class frmTables
             Case ModCommon.MainForm.mnuSettings.Name
                 ShowSettings()
         End Select
+        frmModal.Dispose()
     End Sub
 
     Private Sub ShowWebDialog(ByVal Title As String, ByVal URL As String, ByVal BackCountsIfError As Integer, ByVal Width As Integer, ByVal Height As Integer)
@@ -276,7 +277,8 @@ Public Class frmTables
             ' case and just reload the query already set.
             DirectCast(tlsPeriodType.Items(1), System.Windows.Forms.ToolStripButton).PerformClick()
         End If
-        picIcon.Image = ModCommon.MainForm.imlIcon48.Images("Tables")
+        ' The yearly settings keep the icon ShowSettings gave them.
+        If TableType <> ETableType.AnnualSettings Then picIcon.Image = ModCommon.MainForm.imlIcon48.Images("Tables")
     End Sub
 
     ''' <summary>

@@ -2,9 +2,9 @@ Public Class frmUser
     Protected EditName As String
 
     Public Shared Function NewUser() As DialogResult
-        Dim frmNew As New frmUser
-
-        Return frmNew.ShowDialog
+        Using frmNew As New frmUser
+            Return frmNew.ShowDialog
+        End Using
     End Function
 
     Public Shared Function EditUser(ByVal Name As String) As DialogResult
@@ -29,6 +29,7 @@ Public Class frmUser
         End If
         SQLiteDataReader.Close()
         ClsDatabase.ConnectionClose()
+        frmEdit.Dispose()
 
         Return DialogResult
     End Function

@@ -153,6 +153,26 @@ Public Class CommandLineTests
     End Sub
 
     <Fact>
+    Public Sub ImportPeriodMovementsSkipsALineWithoutAnEmployeeNumber()
+        Dim Seen As New List(Of String), Numbers As List(Of Integer) = Nothing
+        RunProgram({"/IPM", "cmdline-nonum.twn", "ADMINISTRADOR", "~~~~~~", "incidencias.txt"},
+                   "Numero" & vbTab & "Faltas" & vbLf & "x" & vbTab & "1" & vbLf & "10" & vbTab & "1" & vbLf & vbTab & "0" & vbLf,
+                   Sub(f)
+                       If IsMessageBox(f) Then
+                           Seen.Add(MessageText(f))
+                           f.Close()
+                       ElseIf TypeOf f Is frmMain AndAlso Numbers IsNot Nothing Then
+                           f.Close()
+                       ElseIf TypeOf f Is frmImporterPeriodMovements Then
+                           Numbers = DirectCast(GetType(frmImporterPeriodMovements).GetField("EmployeesNumbers", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), List(Of Integer))
+                           f.Close()
+                       End If
+                   End Sub)
+        Assert.Equal({"Formato de número de empleado incorrecto."}, Seen.Distinct().ToArray())
+        Assert.Equal({10}, Numbers)
+    End Sub
+
+    <Fact>
     Public Sub ImportPeriodMovementsRefusesAFileMixingPayTypes()
         Dim Seen As New List(Of String)
         ' Employee 10 is paid by fortnight, employee 12 by month.

@@ -214,6 +214,19 @@ Public Class CompanyFileTests
     End Sub
 
     <Fact>
+    Public Sub OpeningWithoutTheBackupFolderSaysNoBackupWasMade()
+        Dim File = MakeFile("")
+        Dim Away As String = ClsPath.Backup & " " & Path.GetRandomFileName()
+        Directory.Move(ClsPath.Backup, Away)
+        Try
+            WithMain("", AddressOf Usual, Sub() ClsDatabase.OpenDatabase(File))
+        Finally
+            Directory.Move(Away, ClsPath.Backup)
+        End Try
+        Assert.Single(Seen.Where(Function(s) s.StartsWith("No fue posible respaldar el archivo de empresa en '" & ClsPath.Backup & "'.")))
+    End Sub
+
+    <Fact>
     Public Sub CloseClearsTheWindow()
         Dim File = MakeFile("")
         Dim Before As String = Nothing, After As String = Nothing

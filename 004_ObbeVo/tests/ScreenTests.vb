@@ -96,6 +96,28 @@ Public Class ScreenTests
                      "30" & vbTab & "Eva" & vbTab & "Por turnos" & vbTab & "Quincenal" & vbTab & "Activo" & vbCrLf, Copied)
     End Sub
 
+    ''' <summary>
+    ''' Page text may give a row an id that is no number, or fewer fields than the header: the list
+    ''' is refilled with that row selected, and copied with empty cells for the missing fields.
+    ''' </summary>
+    <Fact>
+    Public Sub ListFromPageTextWithOddRowsRefillsAndCopies()
+        Dim Listed As String() = Nothing, Copied As String = Nothing
+        WithCompany(Nothing,
+                    Sub(Main, File)
+                        Dim Child = DirectCast(OpenScreen(Main, 0), frmEmployees)
+                        Dim Page = "id~Nombre~Sueldo<BR>A1~Ana~100<BR>2~Beto<BR>"
+                        Child.FillListView(Page)
+                        Child.lvwMain.Items(0).Selected = True
+                        Child.FillListView(Page)
+                        Listed = Rows(Child)
+                        Button(Child, "&Copiar").PerformClick()
+                        Copied = Clipboard.GetText()
+                    End Sub)
+        Assert.Equal({"Ana|100", "Beto"}, Listed)
+        Assert.Equal("Nombre|Sueldo|" & vbCrLf & "Ana|100" & vbCrLf & "Beto|" & vbCrLf, Copied.Replace(vbTab, "|"))
+    End Sub
+
     <Fact>
     Public Sub DemoFileLocksNewTerminateAndGroupButtons()
         Dim Loaded As String = Nothing, Selected As String = Nothing

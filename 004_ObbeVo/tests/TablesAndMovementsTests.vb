@@ -125,7 +125,8 @@ Public Class TablesAndMovementsTests
             Dim C = DirectCast(Msg, IMethodCallMessage)
             Dim M = DirectCast(C.MethodBase, MethodInfo)
             If M.Name = "Go" AndAlso C.ArgCount = 1 AndAlso TypeOf C.Args(0) Is String Then Urls.Add(CStr(C.Args(0)))
-            Dim Result = M.Invoke(Target, C.Args)
+            ' Without an engine there is no navigation object to pass the call on to.
+            Dim Result = If(Target Is Nothing, Nothing, M.Invoke(Target, C.Args))
             If M.Name = "get_Navigation" Then Result = New NavigationRecorder(M.ReturnType, Result, Urls).GetTransparentProxy()
             Return New ReturnMessage(Result, Nothing, 0, C.LogicalCallContext, C)
         End Function
@@ -343,7 +344,8 @@ Public Class TablesAndMovementsTests
     ''' A period counts only in the active fiscal year (a week may straddle it); the selected period
     ''' follows the employee's pay type; salaries count as assigned only when non-zero, for active
     ''' employees who had entered by the period's end (entry day and month are two-digit text, so
-    ''' one hired in an earlier month of the period's year is counted).
+    ''' one hired in an earlier month of the period's year is counted); a pay type without active
+    ''' employees does not count as some kind with all salaries assigned.
     ''' </summary>
     <Fact>
     Public Sub PeriodAndSalaryChecks()
@@ -360,6 +362,8 @@ Public Class TablesAndMovementsTests
                          Got.AddRange({ClsPeriod.AllMonthActiveEmployeesHaveAssingnedSalary, ClsPeriod.AllWeekActiveEmployeesHaveAssingnedSalary, ClsPeriod.AllFortnightActiveEmployeesHaveAssingnedSalary})
                          ClsPeriod.AssingSalary(3, 2)
                          Got.AddRange({ClsPeriod.AllWeekActiveEmployeesHaveAssingnedSalary, Scalar("SELECT cantidad FROM twnom_pyd_empleado WHERE id_empleado=3")})
+                         ExecOnOpenFile("DELETE FROM twnom_pyd_empleado; UPDATE twnom_empleados SET activo=0 WHERE id=5")
+                         Got.Add(ClsPeriod.ActiveEmployeesOfSomeKindHaveAssignedSalary)
                      End Sub,
                      Sub(c)
                          AddEmployee(c, 1, "Ana", 0, 1500)
@@ -371,7 +375,7 @@ Public Class TablesAndMovementsTests
                          AddSalaryRow(c, 3, 2, 0)
                          AddSalaryRow(c, 5, 1, 800)
                      End Sub)
-        Assert.Equal(New Object() {False, True, True, True, 3, 2, 0, True, False, True, True, 700.0}, Got.ToArray())
+        Assert.Equal(New Object() {False, True, True, True, 3, 2, 0, True, False, True, True, 700.0, False}, Got.ToArray())
     End Sub
 
 #End Region
@@ -380,11 +384,15 @@ Public Class TablesAndMovementsTests
 
     ''' <summary>
     ''' Screens whose content is a page of the local web site open it in the child's WebBrowser at
-    ''' the ClsPath address (server from config.ini) for the chosen period type and button.
+    ''' the ClsPath address (server from config.ini) for the chosen period type and buttons, clicked
+    ''' in turn ("" is the fortnight button). In Reports the report clicked last, even one already
+    ''' shown (at the start, the current one), is the one a period-type change shows.
     ''' </summary>
     <Theory>
     <InlineData(7, "", "http://localhost/Program/RprtQncnl.ptw")>
-    Public Sub WebScreensNavigateToTheirPage(ByVal Entry As Integer, ByVal ButtonText As String, ByVal Url As String)
+    <InlineData(7, "Nómina actual|", "http://localhost/Program/RprtQncnl.ptw|http://localhost/Program/RprtQncnl.ptw")>
+    <InlineData(7, "Reporte anual|Reporte anual|", "http://localhost/Program/RprtAnlQncnl.ptw|http://localhost/Program/RprtAnlQncnl.ptw|http://localhost/Program/RprtAnlQncnl.ptw")>
+    Public Sub WebScreensNavigateToTheirPage(ByVal Entry As Integer, ByVal ButtonTexts As String, ByVal Url As String)
         Dim Urls As List(Of String) = Nothing, Messages As New List(Of String)
         WithOpenFile(Sub(c)
                          AddPeriod(c, 1, 1, #1/1/2025#, #1/15/2025#)
@@ -395,7 +403,9 @@ Public Class TablesAndMovementsTests
                          Main.lvwLeftMenu.Items(Entry).Selected = True
                          Dim Child = DirectCast(Main.LastChild, frmChildWithWebBrowser)
                          Urls = NavigationRecorder.Attach(Child.webMain)
-                         If ButtonText = String.Empty Then Child.tsbFortnight.PerformClick() Else Button(Child, ButtonText).PerformClick()
+                         For Each ButtonText In ButtonTexts.Split("|"c)
+                             If ButtonText = String.Empty Then Child.tsbFortnight.PerformClick() Else Button(Child, ButtonText).PerformClick()
+                         Next
                          T.Stop()
                      End Sub,
                      Sub(c)
@@ -403,7 +413,73 @@ Public Class TablesAndMovementsTests
                          AddSalaryRow(c, 1, 1, 1500)
                      End Sub)
         Assert.Empty(Messages)
-        Assert.Equal(New String() {Url}, Urls)
+        Assert.Equal(Url.Split("|"c), Urls)
+    End Sub
+
+    ''' <summary>Stands in for the browser's Internet Explorer: keeps the post data of Navigate2.</summary>
+    Private Class PostRecorder
+        Implements SHDocVw.InternetExplorer
+        Public Posted As Byte()
+
+        Public ReadOnly Property ReadyState As Integer Implements SHDocVw.InternetExplorer.ReadyState
+            Get
+                Return 4
+            End Get
+        End Property
+
+        Public Sub Navigate2(ByVal URL As Object, ByVal Flags As Object, ByVal TargetFrameName As Object, ByVal PostData As Object, ByVal Headers As Object) Implements SHDocVw.InternetExplorer.Navigate2
+            Posted = DirectCast(PostData, Byte())
+        End Sub
+
+        Public Event BeforeNavigate2 As SHDocVw.BeforeNavigate2EventHandler Implements SHDocVw.InternetExplorer.BeforeNavigate2
+        Public Event DocumentComplete As SHDocVw.DocumentCompleteEventHandler Implements SHDocVw.InternetExplorer.DocumentComplete
+    End Class
+
+    ''' <summary>
+    ''' A page request of a screen or a dialog is sent again with the company file's name as the
+    ''' form field path: a name with accents and an ampersand arrives whole.
+    ''' </summary>
+    <Fact>
+    Public Sub PageRequestsCarryTheCompanyFileNameWhole()
+        Dim Paths As New List(Of String)
+        Dim FilePath = GetType(ClsDatabase).GetField("_Path", BindingFlags.NonPublic Or BindingFlags.Static)
+        RunSta(Sub()
+                   Dim Before = FilePath.GetValue(Nothing)
+                   FilePath.SetValue(Nothing, Path.Combine(Path.GetTempPath(), "Nómina Pérez & Hijos.twn"))
+                   Try
+                       For Each Target As Form In {New frmChild, New frmModalWeb}
+                           Dim IE As New PostRecorder
+                           Target.GetType().GetField("IE", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Target, IE)
+                           Dim Args As Object() = {Nothing, "http://localhost/Program/x.ptw", 0, Nothing, System.Text.Encoding.ASCII.GetBytes("a=1" & Chr(0)), Nothing, False}
+                           Target.GetType().GetMethod("IE_BeforeNavigate2", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, Args)
+                           Dim Fields = System.Text.Encoding.ASCII.GetString(IE.Posted).TrimEnd(Chr(0)).Split("&"c)
+                           Paths.Add(Uri.UnescapeDataString(Fields.Single(Function(f) f.StartsWith("path=")).Substring(5)) & "|" & Args(6).ToString)
+                           Target.Dispose()
+                       Next
+                   Finally
+                       FilePath.SetValue(Nothing, Before)
+                   End Try
+               End Sub)
+        Assert.Equal({"Nómina Pérez & Hijos.twn|True", "Nómina Pérez & Hijos.twn|True"}, Paths)
+    End Sub
+
+    ''' <summary>
+    ''' The screens' and dialogs' message filters drop the browser keys' key-down and key-up only:
+    ''' a typed character with the same code (ª is BrowserSearch's 170) goes through.
+    ''' </summary>
+    <Fact>
+    Public Sub MessageFiltersDropBrowserKeysButNotTypedCharacters()
+        Dim Dropped As New List(Of String)
+        RunSta(Sub()
+                   For Each Filter As IMessageFilter In {New frmChild, New frmModalWeb}
+                       For Each Msg In {&H100, &H102}
+                           Dim m = Message.Create(IntPtr.Zero, Msg, New IntPtr(AscW("ª"c)), IntPtr.Zero)
+                           Dropped.Add(Hex(Msg) & "=" & Filter.PreFilterMessage(m))
+                       Next
+                       DirectCast(Filter, Form).Dispose()
+                   Next
+               End Sub)
+        Assert.Equal({"100=True", "102=False", "100=True", "102=False"}, Dropped)
     End Sub
 
 #End Region
