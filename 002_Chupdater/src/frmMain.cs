@@ -31,8 +31,7 @@ using System.Windows.Forms;
         [DebuggerNonUserCode]
         public frmMain()
         {
-            EventHandler handler = new EventHandler(frmMain_Load);
-            base.Load += handler;
+            base.Load += new EventHandler(frmMain_Load);
             this.InitializeComponent();
         }
 
@@ -90,21 +89,21 @@ using System.Windows.Forms;
             [MethodImpl(MethodImplOptions.Synchronized), DebuggerNonUserCode]
             set
             {
-                WebBrowserNavigatingEventHandler handler = new WebBrowserNavigatingEventHandler(this.Web_Navigating);
-                WebBrowserNavigatedEventHandler handler2 = new WebBrowserNavigatedEventHandler(this.Web_Navigated);
-                WebBrowserDocumentCompletedEventHandler handler3 = new WebBrowserDocumentCompletedEventHandler(this.Web_DocumentCompleted);
+                WebBrowserNavigatingEventHandler navigatingHandler = new WebBrowserNavigatingEventHandler(this.Web_Navigating);
+                WebBrowserNavigatedEventHandler navigatedHandler = new WebBrowserNavigatedEventHandler(this.Web_Navigated);
+                WebBrowserDocumentCompletedEventHandler documentCompletedHandler = new WebBrowserDocumentCompletedEventHandler(this.Web_DocumentCompleted);
                 if (this._Web != null)
                 {
-                    this._Web.Navigating -= handler;
-                    this._Web.Navigated -= handler2;
-                    this._Web.DocumentCompleted -= handler3;
+                    this._Web.Navigating -= navigatingHandler;
+                    this._Web.Navigated -= navigatedHandler;
+                    this._Web.DocumentCompleted -= documentCompletedHandler;
                 }
                 this._Web = value;
                 if (this._Web != null)
                 {
-                    this._Web.Navigating += handler;
-                    this._Web.Navigated += handler2;
-                    this._Web.DocumentCompleted += handler3;
+                    this._Web.Navigating += navigatingHandler;
+                    this._Web.Navigated += navigatedHandler;
+                    this._Web.DocumentCompleted += documentCompletedHandler;
                 }
             }
         }
@@ -119,18 +118,18 @@ using System.Windows.Forms;
             [MethodImpl(MethodImplOptions.Synchronized), DebuggerNonUserCode]
             set
             {
-                DownloadProgressChangedEventHandler handler = new DownloadProgressChangedEventHandler(this.Client_DownloadProgressChanged);
-                AsyncCompletedEventHandler handler2 = new AsyncCompletedEventHandler(this.Client_DownloadFileCompleted);
+                DownloadProgressChangedEventHandler progressChangedHandler = new DownloadProgressChangedEventHandler(this.Client_DownloadProgressChanged);
+                AsyncCompletedEventHandler fileCompletedHandler = new AsyncCompletedEventHandler(this.Client_DownloadFileCompleted);
                 if (this._Client != null)
                 {
-                    this._Client.DownloadProgressChanged -= handler;
-                    this._Client.DownloadFileCompleted -= handler2;
+                    this._Client.DownloadProgressChanged -= progressChangedHandler;
+                    this._Client.DownloadFileCompleted -= fileCompletedHandler;
                 }
                 this._Client = value;
                 if (this._Client != null)
                 {
-                    this._Client.DownloadProgressChanged += handler;
-                    this._Client.DownloadFileCompleted += handler2;
+                    this._Client.DownloadProgressChanged += progressChangedHandler;
+                    this._Client.DownloadFileCompleted += fileCompletedHandler;
                 }
             }
         }
@@ -141,9 +140,9 @@ using System.Windows.Forms;
             this.Client = new WebClient();
             this.AppName = MyProject.Application.CommandLineArgs[0];
             this.LatestVersionURL = MyProject.Application.CommandLineArgs[2];
-            long num2 = this.GetRemoteVersion();
-            long num = this.GetLocalVersion();
-            if (num2 > num)
+            long remoteVersion = this.GetRemoteVersion();
+            long localVersion = this.GetLocalVersion();
+            if (remoteVersion > localVersion)
             {
                 this.Visible = true;
                 this.Web.Navigate("about:blank");
@@ -226,8 +225,8 @@ using System.Windows.Forms;
 
         public long GetVersionLong(string VersionString)
         {
-            double x = (((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[0]) * 1000.0) * 1000.0) * 1000.0) + ((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[1]) * 1000.0) * 1000.0);
-            return checked((long) Math.Round((double) ((x + ((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[2]) * 1000.0))) + Conversions.ToDouble(VersionString.Split(new char[] { '.' })[3]))));
+            double majorAndMinor = (((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[0]) * 1000.0) * 1000.0) * 1000.0) + ((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[1]) * 1000.0) * 1000.0);
+            return checked((long) Math.Round((double) ((majorAndMinor + ((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[2]) * 1000.0))) + Conversions.ToDouble(VersionString.Split(new char[] { '.' })[3]))));
         }
 
         public void Alert(string Text)
