@@ -194,7 +194,7 @@ using System.Windows.Forms;
             {
                 ProjectData.SetProjectError(exception1);
                 ProjectData.ClearProjectError();
-                return 0x7fffffffffffffffL;
+                return long.MaxValue;
             }
         }
 
@@ -226,7 +226,7 @@ using System.Windows.Forms;
         public long GetVersionLong(string VersionString)
         {
             double majorAndMinor = (((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[0]) * 1000.0) * 1000.0) * 1000.0) + ((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[1]) * 1000.0) * 1000.0);
-            return checked((long) Math.Round((double) ((majorAndMinor + ((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[2]) * 1000.0))) + Conversions.ToDouble(VersionString.Split(new char[] { '.' })[3]))));
+            return checked((long) Math.Round((majorAndMinor + ((Conversions.ToDouble(VersionString.Split(new char[] { '.' })[2]) * 1000.0))) + Conversions.ToDouble(VersionString.Split(new char[] { '.' })[3])));
         }
 
         public void Alert(string Text)

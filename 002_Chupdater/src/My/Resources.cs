@@ -32,7 +32,7 @@ using System.Runtime.CompilerServices;
         {
             get
             {
-                return (byte[]) RuntimeHelpers.GetObjectValue(ResourceManager.GetObject("Downloading", resourceCulture));
+                return (byte[]) ResourceManager.GetObject("Downloading", resourceCulture);
             }
         }
     }
