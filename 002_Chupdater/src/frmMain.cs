@@ -169,10 +169,8 @@ using System.Windows.Forms;
                 this.DownloadURL = MyProject.Computer.FileSystem.ReadAllText(tempFileName).Split(new char[] { '\r' })[2];
                 return this.GetVersionLong(MyProject.Computer.FileSystem.ReadAllText(tempFileName).Split(new char[] { '\r' })[0]);
             }
-            catch (Exception exception1)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(exception1);
-                ProjectData.ClearProjectError();
                 return long.MinValue;
             }
             finally
@@ -190,10 +188,8 @@ using System.Windows.Forms;
             {
                 return this.GetVersionLong(MyProject.Application.CommandLineArgs[1]);
             }
-            catch (Exception exception1)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(exception1);
-                ProjectData.ClearProjectError();
                 return long.MaxValue;
             }
         }
@@ -214,10 +210,8 @@ using System.Windows.Forms;
                 MyProject.Computer.FileSystem.WriteAllBytes(path, My.Resources.Resources.Downloading, false);
                 this.Web.Navigate(path);
             }
-            catch (Exception exception1)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(exception1);
-                ProjectData.ClearProjectError();
                 return false;
             }
             return true;
@@ -282,10 +276,8 @@ using System.Windows.Forms;
             {
                 signed = IsTrustedSignedFile(this.DownloadedPath);
             }
-            catch (Exception exception1)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(exception1);
-                ProjectData.ClearProjectError();
             }
             if (!signed)
             {
@@ -368,10 +360,8 @@ using System.Windows.Forms;
             {
                 this.Web.Document.GetElementById("ProgressBar").SetAttribute("WIDTH", checked(ProgressPercentage * 3).ToString());
             }
-            catch (Exception exception1)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(exception1);
-                ProjectData.ClearProjectError();
             }
         }
         [DebuggerHidden]

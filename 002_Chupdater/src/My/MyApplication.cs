@@ -22,13 +22,7 @@ using System.Windows.Forms;
         [EditorBrowsable(EditorBrowsableState.Advanced), DebuggerHidden, STAThread]
         internal static void Main(string[] Args)
         {
-            try
-            {
-                Application.SetCompatibleTextRenderingDefault(UseCompatibleTextRendering);
-            }
-            finally
-            {
-            }
+            Application.SetCompatibleTextRenderingDefault(UseCompatibleTextRendering);
             MyProject.Application.Run(Args);
         }
 
