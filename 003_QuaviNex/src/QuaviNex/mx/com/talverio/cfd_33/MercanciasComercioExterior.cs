@@ -3,7 +3,7 @@ using System.CodeDom.Compiler;
 using System.ComponentModel;
 using System.Diagnostics;
 using System.Xml.Serialization;
-using Mercancia1 = QuaviNex.mx.com.talverio.cfd.Mercancia;
+using QuaviNex.mx.com.talverio.cfd;
 
 namespace QuaviNex.mx.com.talverio.cfd_33 {
     [XmlType(Namespace="http://tempuri.org/")]
@@ -13,9 +13,9 @@ namespace QuaviNex.mx.com.talverio.cfd_33 {
     [GeneratedCode("System.Xml", "4.8.4161.0")]
     public class MercanciasComercioExterior {
 
-        private Mercancia1[] mercanciasField;
+        private Mercancia[] mercanciasField;
         
-        public Mercancia1[] Mercancias {
+        public Mercancia[] Mercancias {
             get {
                 return mercanciasField;
             }
