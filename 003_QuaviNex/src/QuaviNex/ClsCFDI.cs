@@ -69,8 +69,7 @@ namespace QuaviNex
                     {
                         // Strips the delimiters and trims. For example, "<!--  <TWN>x</TWN> -->"
                         // gives "<TWN>x</TWN>".
-                        String comment = content.Substring(begin + "<!--".Length, end - begin - "<!--".Length).Trim();
-                        return comment;
+                        return content.Substring(begin + "<!--".Length, end - begin - "<!--".Length).Trim();
                     }
                 }
             }
