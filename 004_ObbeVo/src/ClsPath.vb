@@ -721,10 +721,9 @@ Public Class ClsPath
     Public Shared ReadOnly Property WebSitePath() As String
         Get
             Dim CustomPort As String = ModCommon.ReadPrivateProfileString("Port")
-            ' This literal is the value compared against to mean the setting is absent. Every
-            ' settings read in this class checks for the same text, so it must stay identical
-            ' everywhere.
-            If CustomPort = "I am no one, I am no one!!!" Then
+            ' PRIVATE_PROFILES_STRING_NOT_FOUND is the value compared against to mean the setting
+            ' is absent. Every settings read in this class checks for it.
+            If CustomPort = PRIVATE_PROFILES_STRING_NOT_FOUND Then
                 CustomPort = String.Empty
             Else
                 CustomPort = ":" & CustomPort
@@ -740,7 +739,7 @@ Public Class ClsPath
             ' A configured DataPath is returned as written, without checking that the folder
             ' exists.
             Dim CustomPath = ModCommon.ReadPrivateProfileString("DataPath")
-            If CustomPath = "I am no one, I am no one!!!" Then
+            If CustomPath = PRIVATE_PROFILES_STRING_NOT_FOUND Then
                 ' With no DataPath setting, the "Data" folder beside the executable is used only
                 ' if it exists. Otherwise the result is String.Empty, which callers must treat as
                 ' "no data folder".
@@ -787,7 +786,7 @@ Public Class ClsPath
             ' Same rule as Data: a configured TempPath is returned unchecked, and the default
             ' "Program\Temp" folder is returned only if it exists, else String.Empty.
             Dim CustomPath = ModCommon.ReadPrivateProfileString("TempPath")
-            If CustomPath = "I am no one, I am no one!!!" Then
+            If CustomPath = PRIVATE_PROFILES_STRING_NOT_FOUND Then
                 Dim d = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Program\Temp")
                 If My.Computer.FileSystem.DirectoryExists(d) Then
                     Return d
@@ -889,7 +888,7 @@ Public Class ClsPath
         _ServerName = ModCommon.ReadPrivateProfileString("Server")
         ' A configured server is used exactly as written, with no upper-casing. Only the name
         ' derived from the database path is upper-cased.
-        If _ServerName = "I am no one, I am no one!!!" Then
+        If _ServerName = PRIVATE_PROFILES_STRING_NOT_FOUND Then
             _ServerName = GetComputerNameFromFilePath(DataBasePath)
         End If
         ' False tells the caller that every page address would have no host part.
