@@ -74,14 +74,14 @@ Partial Public Class ClsDatabase
     Public Shared Sub ExecuteNonQuery(ByVal Cmd As String)
         ' Records whether the caller already holds the connection open, as BeginTransaction does,
         ' so only a connection opened here is closed again.
-        Dim dbErase As Boolean = Connection.State = ConnectionState.Open
+        Dim AlreadyOpen As Boolean = Connection.State = ConnectionState.Open
         Dim Sql As New SQLiteCommand(Connection)
         Sql.CommandText = Cmd
-        If Not dbErase Then ConnectionOpen()
+        If Not AlreadyOpen Then ConnectionOpen()
         Try
             Sql.ExecuteNonQuery()
         Finally
-            If Not dbErase Then ConnectionClose()
+            If Not AlreadyOpen Then ConnectionClose()
         End Try
     End Sub
     Public Shared Sub ConnectionOpen()
