@@ -30,41 +30,41 @@ Public Class frmPeriods
     End Sub
 
     Private Sub New_Click()
-        Dim totypenone As ClsPeriod.EPeriodType
+        Dim eTipoPeriodo As ClsPeriod.EPeriodType
         Dim frmWeb As frmModalWeb = New frmModalWeb
-        Dim resulttype As Boolean
+        Dim bolCancel As Boolean
         'Obtiene el tipo de periodo a crear
         Using frmPeriodType As frmPeriodType = New frmPeriodType
             If tsbFortnight.Checked Then
-                totypenone = frmPeriodType.GetCreatePeriodType("Seleccione el tipo de periodo de pago a crear:")
+                eTipoPeriodo = frmPeriodType.GetCreatePeriodType("Seleccione el tipo de periodo de pago a crear:")
             ElseIf tsbMonth.Checked Then
-                totypenone = frmPeriodType.GetCreatePeriodType("Seleccione el tipo de periodo de pago a crear:")
+                eTipoPeriodo = frmPeriodType.GetCreatePeriodType("Seleccione el tipo de periodo de pago a crear:")
             ElseIf tsbWeek.Checked Then
-                totypenone = frmPeriodType.GetCreatePeriodType("Seleccione el tipo de periodo de pago a crear:")
+                eTipoPeriodo = frmPeriodType.GetCreatePeriodType("Seleccione el tipo de periodo de pago a crear:")
             Else
-                totypenone = frmPeriodType.GetCreatePeriodType("Seleccione el tipo de periodo de pago a crear:")
+                eTipoPeriodo = frmPeriodType.GetCreatePeriodType("Seleccione el tipo de periodo de pago a crear:")
             End If
         End Using
 
-        ' With no Case Else, any other picked value opens no dialog and resulttype stays False.
-        Select Case totypenone
+        ' With no Case Else, any other picked value opens no dialog and bolCancel stays False.
+        Select Case eTipoPeriodo
             Case ClsPeriod.EPeriodType.Week
-                ' resulttype is True when the dialog closes with anything but OK.
-                resulttype = frmWeb.ShowDialog("Crear periodo de pago semanal", ClsPath.PeriodCreateWeek, 2, 524, 468) <> Windows.Forms.DialogResult.OK
+                ' bolCancel is True when the dialog closes with anything but OK.
+                bolCancel = frmWeb.ShowDialog("Crear periodo de pago semanal", ClsPath.PeriodCreateWeek, 2, 524, 468) <> Windows.Forms.DialogResult.OK
             Case ClsPeriod.EPeriodType.Fortnight
-                resulttype = frmWeb.ShowDialog("Crear periodo de pago quincenal", ClsPath.PeriodCreateFortnight, 2, 535, 298) <> Windows.Forms.DialogResult.OK
+                bolCancel = frmWeb.ShowDialog("Crear periodo de pago quincenal", ClsPath.PeriodCreateFortnight, 2, 535, 298) <> Windows.Forms.DialogResult.OK
             Case ClsPeriod.EPeriodType.Month
-                resulttype = frmWeb.ShowDialog("Crear periodo de pago mensual", ClsPath.PeriodCreateMonth, 2, 530, 208) <> Windows.Forms.DialogResult.OK
+                bolCancel = frmWeb.ShowDialog("Crear periodo de pago mensual", ClsPath.PeriodCreateMonth, 2, 530, 208) <> Windows.Forms.DialogResult.OK
         End Select
         frmWeb.Dispose()
         'Si se eligió un tipo de periodo y el resultado fue sin error, actualiza la interfaz
-        If totypenone <> 0 AndAlso Not resulttype Then UpdatePeriodTypeButtonsEnabled()
+        If eTipoPeriodo <> ClsPeriod.EPeriodType.None AndAlso Not bolCancel Then UpdatePeriodTypeButtonsEnabled()
     End Sub
 
     Private Sub Edit_Click()
-        Dim totypenone As ClsPeriod.EPeriodType
+        Dim eTipoPeriodo As ClsPeriod.EPeriodType
         Dim frmWeb As frmModalWeb = New frmModalWeb
-        Dim resulttype As Boolean
+        Dim bolCancel As Boolean
         'Obtiene el tipo de periodo a editar
         If Not ClsPeriod.ThereArePeriodsOfSomeKind Then
             Alert("Es necesario crear al menos un tipo de periodo de pago para poder editarlo.") : Exit Sub
@@ -73,27 +73,27 @@ Public Class frmPeriods
             ' The type whose toolbar button is checked is passed along with the prompt; with none
             ' checked, the picker gets only the prompt.
             If tsbFortnight.Checked Then
-                totypenone = frmPeriodType.GetEditPeriodType("Seleccione el tipo de periodo de pago a editar:", ClsPeriod.EPeriodType.Fortnight)
+                eTipoPeriodo = frmPeriodType.GetEditPeriodType("Seleccione el tipo de periodo de pago a editar:", ClsPeriod.EPeriodType.Fortnight)
             ElseIf tsbMonth.Checked Then
-                totypenone = frmPeriodType.GetEditPeriodType("Seleccione el tipo de periodo de pago a editar:", ClsPeriod.EPeriodType.Month)
+                eTipoPeriodo = frmPeriodType.GetEditPeriodType("Seleccione el tipo de periodo de pago a editar:", ClsPeriod.EPeriodType.Month)
             ElseIf tsbWeek.Checked Then
-                totypenone = frmPeriodType.GetEditPeriodType("Seleccione el tipo de periodo de pago a editar:", ClsPeriod.EPeriodType.Week)
+                eTipoPeriodo = frmPeriodType.GetEditPeriodType("Seleccione el tipo de periodo de pago a editar:", ClsPeriod.EPeriodType.Week)
             Else
-                totypenone = frmPeriodType.GetEditPeriodType("Seleccione el tipo de periodo de pago a editar:")
+                eTipoPeriodo = frmPeriodType.GetEditPeriodType("Seleccione el tipo de periodo de pago a editar:")
             End If
         End Using
 
-        Select Case totypenone
+        Select Case eTipoPeriodo
             Case ClsPeriod.EPeriodType.Week
-                resulttype = frmWeb.ShowDialog("Editar periodo de pago semanal", ClsPath.PeriodEditWeek, 2, 500, 497) <> Windows.Forms.DialogResult.OK
+                bolCancel = frmWeb.ShowDialog("Editar periodo de pago semanal", ClsPath.PeriodEditWeek, 2, 500, 497) <> Windows.Forms.DialogResult.OK
             Case ClsPeriod.EPeriodType.Fortnight
-                resulttype = frmWeb.ShowDialog("Editar periodo de pago quincenal", ClsPath.PeriodEditFortnight, 2, 500, 497) <> Windows.Forms.DialogResult.OK
+                bolCancel = frmWeb.ShowDialog("Editar periodo de pago quincenal", ClsPath.PeriodEditFortnight, 2, 500, 497) <> Windows.Forms.DialogResult.OK
             Case ClsPeriod.EPeriodType.Month
-                resulttype = frmWeb.ShowDialog("Editar periodo de pago mensual", ClsPath.PeriodEditMonth, 2, 500, 444) <> Windows.Forms.DialogResult.OK
+                bolCancel = frmWeb.ShowDialog("Editar periodo de pago mensual", ClsPath.PeriodEditMonth, 2, 500, 444) <> Windows.Forms.DialogResult.OK
         End Select
         frmWeb.Dispose()
         'Si se eligió un tipo de periodo, actualiza la interfaz
-        If totypenone <> 0 Then UpdatePeriodTypeButtonsEnabled()
+        If eTipoPeriodo <> ClsPeriod.EPeriodType.None Then UpdatePeriodTypeButtonsEnabled()
     End Sub
 
     ''' <summary>
