@@ -86,7 +86,7 @@ Public Class frmPayroll
             ' asked for.
             If strPath.Contains("?") Then Throw New Exception("Path contains ?")
 
-            Dim frmModalWeb1 As frmModalWeb
+            Dim frmXMLGenerator As frmModalWeb
 
             ' Nothing means the date selector was cancelled. In that case the generator window is
             ' never opened.
@@ -99,10 +99,10 @@ Public Class frmPayroll
                 Exit Sub
             End If
 
-            frmModalWeb1 = New frmModalWeb()
-            frmModalWeb1.TopToolbar = True
-            frmModalWeb1.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
-            frmModalWeb1.ShowDialog("Generador de archivos XML", strPath, 0, 810, 600)
+            frmXMLGenerator = New frmModalWeb()
+            frmXMLGenerator.TopToolbar = True
+            frmXMLGenerator.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
+            frmXMLGenerator.ShowDialog("Generador de archivos XML", strPath, 0, 810, 600)
         End If
     End Sub
 
