@@ -29,8 +29,8 @@ Public Class frmPayroll
 
         ' These buttons start enabled only when some period exists. After that, the period
         ' selection handlers below enable or disable the whole right-hand strip.
-        CType(Me.tlsRightButtons.Items(0), ToolStripButton).Enabled = ClsPeriod.ThereArePeriodsOfSomeKind
-        CType(Me.tlsRightButtons.Items(1), ToolStripButton).Enabled = ClsPeriod.ThereArePeriodsOfSomeKind
+        Me.tlsRightButtons.Items(0).Enabled = ClsPeriod.ThereArePeriodsOfSomeKind
+        Me.tlsRightButtons.Items(1).Enabled = ClsPeriod.ThereArePeriodsOfSomeKind
     End Sub
 
     Private Sub PrintAllReceipts_Click()

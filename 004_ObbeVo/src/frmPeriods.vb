@@ -18,7 +18,7 @@ Public Class frmPeriods
 
         ' The second right-hand button is enabled only when some period exists; Edit_Click repeats
         ' that check on its own.
-        CType(tlsRightButtons.Items(1), ToolStripButton).Enabled = ClsPeriod.ThereArePeriodsOfSomeKind
+        tlsRightButtons.Items(1).Enabled = ClsPeriod.ThereArePeriodsOfSomeKind
     End Sub
 
     ''' <summary>

@@ -23,8 +23,8 @@ Public Class frmReports
         PeriodButtonEnabledsRequireAssignedSalary = True
         PeriodButtonEnabledsRequireEmployees = True
 
-        CType(tlsRightButtons.Items(0), ToolStripButton).Enabled = ClsPeriod.ThereArePeriodsOfSomeKind
-        CType(tlsRightButtons.Items(1), ToolStripButton).Enabled = ClsPeriod.ThereArePeriodsOfSomeKind
+        tlsRightButtons.Items(0).Enabled = ClsPeriod.ThereArePeriodsOfSomeKind
+        tlsRightButtons.Items(1).Enabled = ClsPeriod.ThereArePeriodsOfSomeKind
     End Sub
 
     Private Sub PayrollByPeriods_Click()

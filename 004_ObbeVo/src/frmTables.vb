@@ -275,7 +275,7 @@ Public Class frmTables
             ' ISR and subsidy lists get their query only from the period handlers, so this click
             ' is what first fills them. For vacations and yearly settings those handlers match no
             ' case and just reload the query already set.
-            DirectCast(tlsPeriodType.Items(1), System.Windows.Forms.ToolStripButton).PerformClick()
+            tlsPeriodType.Items(1).PerformClick()
         End If
         ' The yearly settings keep the icon ShowSettings gave them.
         If TableType <> ETableType.AnnualSettings Then picIcon.Image = ModCommon.MainForm.imlIcon48.Images("Tables")
@@ -293,7 +293,7 @@ Public Class frmTables
             ' The row with id 1 can never be deleted. Items(2) is the delete button only while
             ' CreateRightButtons runs first and keeps its order.
             If SelectedItem.Tag = 1.ToString Then
-                DirectCast(tlsRightButtons.Items(2), System.Windows.Forms.ToolStripButton).Enabled = False
+                tlsRightButtons.Items(2).Enabled = False
             End If
         End If
     End Sub
