@@ -142,8 +142,8 @@ Public Class frmChild
         Dim ReadyState As Integer
 
         If ReadPrivateProfileString("WaitUntilReadyStateInteractive") = "1" Then _
-            ReadyState = 3 Else _
-            ReadyState = 4
+            ReadyState = WebBrowserReadyState.Interactive Else _
+            ReadyState = WebBrowserReadyState.Complete
 
         WaitingForIE = True
         WebTimeout.Start()
