@@ -126,9 +126,9 @@ Public Class TimbrarCFDILauncher
     Public Shared Function GetSignatureArgument() As String
         Dim loteBase64 As String = ""
         If ClsDatabase.Connection IsNot Nothing Then
-            Dim ArchivoCer As String = ClsDatabase.ExecuteScalar("SELECT certificado_ruta FROM twnom_configuracion WHERE activo;", String.Empty).ToString.ToString().Trim()
+            Dim ArchivoCer As String = ClsDatabase.ExecuteScalar("SELECT certificado_ruta FROM twnom_configuracion WHERE activo;", String.Empty).ToString().Trim()
             Dim ArchivoKey As String = ClsDatabase.ExecuteScalar("SELECT key_ruta FROM twnom_configuracion WHERE activo;", String.Empty).ToString().Trim()
-            Dim pass As String = ClsDatabase.ExecuteScalar("SELECT contrasena FROM twnom_configuracion WHERE activo;", String.Empty).ToString.ToString().Trim()
+            Dim pass As String = ClsDatabase.ExecuteScalar("SELECT contrasena FROM twnom_configuracion WHERE activo;", String.Empty).ToString().Trim()
             If ArchivoCer <> String.Empty And ArchivoKey <> String.Empty And pass <> String.Empty Then
                 ArchivoCer = IO.Path.GetFileName(ArchivoCer)
                 Dim lote As String = ArchivoCer + "|" + ArchivoKey + "|" + pass
