@@ -51,7 +51,7 @@ Public Class frmModalWeb : Implements IMessageFilter
     Public IsEmployeeImport As Boolean
 
     ''' <summary>
-    ''' A value type: each row assignment copies it, so reusing PeriodMovement and reading BFiles
+    ''' A value type: each row assignment copies it, so reusing PeriodMovement and reading StoredMovement
     ''' out of the dictionary never alters stored entries.
     ''' </summary>
     Private Structure SPeriodMovement
@@ -371,7 +371,7 @@ Public Class frmModalWeb : Implements IMessageFilter
         Dim Line As String
         Dim strBFile As New StringBuilder
         Dim dicPeriodMovements As New Dictionary(Of String, SPeriodMovement)
-        Dim PeriodMovement, BFiles As SPeriodMovement
+        Dim PeriodMovement, StoredMovement As SPeriodMovement
 
         tmrSelectedFileChange.Enabled = False
 
@@ -438,8 +438,8 @@ Public Class frmModalWeb : Implements IMessageFilter
                             ' row is still written with the running total, so rows 5/P01/100 then
                             ' 5/P01/50 are written as 100 and then 150.
                             If dicPeriodMovements.ContainsKey(Key) Then
-                                BFiles = dicPeriodMovements(Key)
-                                PeriodMovement.Value += BFiles.Value
+                                StoredMovement = dicPeriodMovements(Key)
+                                PeriodMovement.Value += StoredMovement.Value
                                 dicPeriodMovements.Remove(Key)
                                 dicPeriodMovements.Add(Key, PeriodMovement)
                             Else
